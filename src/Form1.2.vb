@@ -86,22 +86,22 @@ Partial Public Class Form1
                         Try
                             ' A non-numeric code prefix throws here, so the event is never set and
                             ' the waiting thread gets no reply.
-                            lastInterfaceDWN = Convert.ToInt32(processedStructureForInterface.sBuffer.Substring(0, cntrStep).Trim())
+                            m_httpRespCode = Convert.ToInt32(processedStructureForInterface.sBuffer.Substring(0, cntrStep).Trim())
                             cntrStep += 1
-                            lastServerStringAppendMessage = processedStructureForInterface.sBuffer.Substring(cntrStep, processedStructureForInterface.sBuffer.Length - cntrStep)
+                            m_sHttpResult = processedStructureForInterface.sBuffer.Substring(cntrStep, processedStructureForInterface.sBuffer.Length - cntrStep)
                             ' The text is split at strDoubleEnter. The head stays in the message
                             ' and the rest, separator included, goes to the Lower field. With no
                             ' match, the Lower field keeps its previous value. For example, with a
                             ' one-character separator, "12" & sep & "hello" gives code 12 and text
                             ' "hello".
-                            idxEnter = lastServerStringAppendMessage.IndexOf(strDoubleEnter)
+                            idxEnter = m_sHttpResult.IndexOf(strDoubleEnter)
                             If idxEnter >= 0 Then
-                                lastServerStringAppendMessageLower = lastServerStringAppendMessage.Substring(idxEnter, lastServerStringAppendMessage.Length - idxEnter)
-                                lastServerStringAppendMessage = lastServerStringAppendMessage.Substring(0, idxEnter)
+                                m_sRespFilePath = m_sHttpResult.Substring(idxEnter, m_sHttpResult.Length - idxEnter)
+                                m_sHttpResult = m_sHttpResult.Substring(0, idxEnter)
                             End If
                             ' The event is set only after every field is written, so the woken
                             ' thread reads a complete reply.
-                            manualInterfaceStuff.Set()
+                            m_evt_AllHttpRespRec.Set()
                         Catch ex As Exception
                         End Try
                     End If
@@ -208,7 +208,7 @@ Partial Public Class Form1
                 dtgProxiesInfo.Rows.Add(strSearchHTTPSSSL, intHTTPSSSLSearch)
                 dtgProxiesInfo.Rows.Add(strSearchSOCKS4, intSOCKS4Search)
             End If
-            dtgProxiesInfo.CurrentRow.Selected = False
+            If dtgProxiesInfo.CurrentRow IsNot Nothing Then dtgProxiesInfo.CurrentRow.Selected = False
         End SyncLock
     End Sub
 
@@ -244,16 +244,16 @@ Partial Public Class Form1
             For Each oneFindPair In lstFind
                 dtgSortBy.Rows.Add(oneFindPair.Value.strSortByName, oneFindPair.Value.strListDisplay, 0, strStatusHidden, 0)
             Next oneFindPair
-            dtgSortBy.CurrentRow.Selected = False
+            If dtgSortBy.CurrentRow IsNot Nothing Then dtgSortBy.CurrentRow.Selected = False
         End SyncLock
 
     End Sub
 
     ''' <summary>
     ''' Calls from worker threads are marshalled onto the UI thread. Only Working and Searching move
-    ''' to a stopping state. Because this also handles Shown, it runs when the form is first shown.
+    ''' to a stopping state. The form is hidden, because the caller ends the program next.
     ''' </summary>
-    Private Sub SignalThreadsToStopProcessing() Handles Me.Shown
+    Private Sub SignalThreadsToStopProcessing()
         If Me.InvokeRequired Then
             Me.Invoke(New voidDelegate(AddressOf SignalThreadsToStopProcessing))
         Else
@@ -497,6 +497,173 @@ Partial Public Class Form1
                 UpdateProxyRow(oneProxy)
             End If
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' Ends what the program started: the search, crawl, checker and helper threads. The filter
+    ''' choices are kept first.
+    ''' </summary>
+    Private Sub StopProgram()
+        DoStoreSettings()
+        eState = STATE.Quit
+        For Each oThread As Thread In New Thread() {m_thProxy, m_thProxyHttp, m_thProx2txt}
+            If oThread IsNot Nothing AndAlso oThread.IsAlive Then oThread.Abort()
+        Next
+        For Each oThreads As Thread() In New Thread()() {procInterfaceStuff, procStartNewInstance}
+            If oThreads Is Nothing Then Continue For
+            For Each oThread As Thread In oThreads
+                If oThread IsNot Nothing AndAlso oThread.IsAlive Then oThread.Abort()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the settings file beside the program into the globals and shows them.
+    ''' </summary>
+    Private Sub LoadSettings()
+        Dim dicSet As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim sFile As String = Application.StartupPath & strSettingsFile
+        If File.Exists(sFile) Then
+            For Each sLine As String In File.ReadAllLines(sFile)
+                Dim iEq As Integer = sLine.IndexOf("="c)
+                If iEq > 0 AndAlso Not sLine.TrimStart().StartsWith("#") Then dicSet(sLine.Substring(0, iEq).Trim()) = sLine.Substring(iEq + 1).Trim()
+            Next
+        End If
+        Dim GetSet As Func(Of String, String, String) = Function(sKey, sDefault) If(dicSet.ContainsKey(sKey), dicSet(sKey), sDefault)
+        strProxySourceUrls = GetSet("ProxySourceUrls", String.Empty).Replace(",", vbTab)
+        dSettingsGlobal.bIniSourceChanged = strProxySourceUrls <> String.Empty
+        intSetFast = CInt(GetSet("Fast", intSetFast))
+        intSetMedium = CInt(GetSet("Medium", intSetMedium))
+        intSetSlow = CInt(GetSet("Slow", intSetSlow))
+        intSetTimeOutUrl = CInt(GetSet("TimeOutConnect", intSetTimeOutUrl))
+        intSetTimeOutRespons = CInt(GetSet("TimeOutReadWrite", intSetTimeOutRespons))
+        intSetTimeOutSearchUrl = CInt(GetSet("TimeOutSearchUrl", intSetTimeOutSearchUrl))
+        intSetNrLoopsActualPath = CInt(GetSet("NrLoopsActualPath", intSetNrLoopsActualPath))
+        m_bSettings_OK = CBool(GetSet("CheckAnonymity", m_bSettings_OK))
+        bSettingsCheckServer = CBool(GetSet("CheckServer", bSettingsCheckServer))
+        bSettingsCheckUseRedirect = CBool(GetSet("UseRedirect", bSettingsCheckUseRedirect))
+        bSettingsCheckCountryCode = CBool(GetSet("CheckCountryCode", bSettingsCheckCountryCode))
+        bProxyLevelTransparent = CBool(GetSet("LevelTransparent", bProxyLevelTransparent))
+        bProxyLevelAnonymous = CBool(GetSet("LevelAnonymous", bProxyLevelAnonymous))
+        bProxyLevelElite = CBool(GetSet("LevelElite", bProxyLevelElite))
+        bProxySpeedFast = CBool(GetSet("SpeedFast", bProxySpeedFast))
+        bProxySpeedMedium = CBool(GetSet("SpeedMedium", bProxySpeedMedium))
+        bProxySpeedSlow = CBool(GetSet("SpeedSlow", bProxySpeedSlow))
+        ' Only the autostart that checks the saved list again can be chosen; an unlimited start
+        ' needs a licence.
+        If GetSet("AutoStart", "0") = CStr(START_AUTOSTART.Latest_30) Then dSettingsGlobal.eStart = START_AUTOSTART.Latest_30
+        strApprox_CountryOpt_Url = GetSet("CountryUrl", String.Empty)
+        strUrlTocCheck = GetSet("UrlToCheck", String.Empty)
+        strUrlTocCheck02 = GetSet("UrlToCheck02", String.Empty)
+        strUrlTocCheck03 = GetSet("UrlToCheck03", String.Empty)
+        strAttrib_TestSearch01 = GetSet("TestSearch01", String.Empty)
+        strAttrib_TestSearch02 = GetSet("TestSearch02", String.Empty)
+        strAttrib_TestSearch03 = GetSet("TestSearch03", String.Empty)
+        strCheckURL = GetSet("JudgeUrl", String.Empty)
+        strSearch = GetSet("MyAddress", String.Empty)
+        updateInfo.strUpdateURL = GetSet("UpdateUrl", String.Empty)
+        updateInfo.strDisplayURL = updateInfo.strUpdateURL
+        URL_PURCHASE_ONLINE = GetSet("PurchaseUrl", String.Empty)
+        txtFileName.Text = GetSet("ProxyFile", String.Empty)
+        rdbProxyLevelTransparent.Checked = bProxyLevelTransparent
+        rdbProxyLevelAnonymous.Checked = bProxyLevelAnonymous
+        rdbProxyLevelElite.Checked = bProxyLevelElite
+        rdbProxySpeedFast.Checked = bProxySpeedFast
+        rdbProxySpeedMedium.Checked = bProxySpeedMedium
+        rdbProxySpeedSlow.Checked = bProxySpeedSlow
+        RefreshLicense()
+        SetCheckboxes()
+    End Sub
+
+    Private Sub EnableInterface(ByVal bFinder As Boolean, ByVal bOption As Boolean, ByVal bClear As Boolean, ByVal bUpdate As Boolean)
+        DoEnableControls(bFinder, bOption, bClear, bUpdate)
+    End Sub
+
+    Private Sub EnableInterface(ByVal bGroup As Boolean, ByVal bSelectFile As Boolean, ByVal bOpenFile As Boolean, ByVal bNewer As Boolean, ByVal bClipboard As Boolean)
+        DoEnableControlsProxySource(bGroup, bSelectFile, bOpenFile, bNewer, bClipboard)
+    End Sub
+
+    Private Sub SetExportSizeAndImportState(ByVal bAdd As Boolean, ByVal bRemove As Boolean, ByVal bEdit As Boolean, ByVal bSave As Boolean)
+        DoEnableControlsSearchInternet(bAdd, bRemove, bEdit, bSave)
+    End Sub
+
+    ''' <summary>
+    ''' One client slot: starts its helper, waits for the helper's start report that DefWndProc puts
+    ''' into the slot, then crawls the source pages in this slot.
+    ''' </summary>
+    Private Sub StartOneWorkingClient(ByVal objSlot As Object)
+        Dim intSlot As Integer = CInt(objSlot)
+        Try
+            StartNewClient()
+        Catch ex As Exception
+        End Try
+        If manualStartNewInstance(intSlot).WaitOne(intSetTimeOutUrl) AndAlso lastServerDWN(intSlot) = ResponseCode.OK Then
+            DoStatusText(lastStartupReportText(intSlot))
+        End If
+        ThreadManager_Proc(intSlot)
+    End Sub
+
+    Private Sub UpdateProxiesInfoRow(ByVal strName As String, ByVal strValue As String)
+        If dtgProxiesInfo.InvokeRequired Then
+            dtgProxiesInfo.Invoke(New SetStatusCallback(AddressOf UpdateProxiesInfoRow), New Object() {strName, strValue})
+        Else
+            For Each oRow As DataGridViewRow In dtgProxiesInfo.Rows
+                If CStr(oRow.Cells(0).Value) = strName Then oRow.Cells(1).Value = strValue
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows a checked proxy's type and speed in its row of the found list, and keeps an alive
+    ''' one for saving: its speed class comes from the thresholds in the options, and a proxy
+    ''' slower than the slow threshold is not kept.
+    ''' </summary>
+    Private Sub UpdateProxyRow(ByVal oneProxy As clsProxy)
+        If dgvShowNewIP.InvokeRequired Then
+            dgvShowNewIP.Invoke(New Action(Of clsProxy)(AddressOf UpdateProxyRow), oneProxy)
+            Exit Sub
+        End If
+        Dim oNewProxy As NewProxy = Nothing
+        Dim oProx As New Proxy
+        SyncLock LockListNewProxy
+            ListNewProxy.TryGetValue(oneProxy.strIP & "-" & oneProxy.strPort, oNewProxy)
+        End SyncLock
+        Select Case oneProxy.typAnonymity
+            Case ProxyAnonymity.Transparent
+                oProx.eType = PROXY_TYPE.Transparent
+            Case ProxyAnonymity.Anonymous
+                oProx.eType = PROXY_TYPE.Anonymous
+            Case ProxyAnonymity.Elite
+                oProx.eType = PROXY_TYPE.Elite
+        End Select
+        If oneProxy.intResponseTime <= intSetFast Then
+            oProx.eSpeed = PROXY_SPEED.Fast
+        ElseIf oneProxy.intResponseTime <= intSetMedium Then
+            oProx.eSpeed = PROXY_SPEED.Medium
+        ElseIf oneProxy.intResponseTime <= intSetSlow Then
+            oProx.eSpeed = PROXY_SPEED.Slow
+        End If
+        If oNewProxy IsNot Nothing Then
+            oNewProxy.ProxyMode = [Enum].Parse(GetType(VPN_MODE), oneProxy.typAnonymity.ToString())
+            oNewProxy.ResponseTime = oneProxy.intResponseTime
+            oNewProxy.ProxyStatus = PROXY_CHECK_STATUS.Checked
+            oProx.sCountry = oNewProxy.ProxyCountry
+            SyncLock LockDataGridViewNewProxyInfo
+                For Each oRow As DataGridViewRow In dgvShowNewIP.Rows
+                    If CStr(oRow.Cells(0).Value) = oneProxy.strIP AndAlso CStr(oRow.Cells(1).Value) = oneProxy.strPort Then
+                        oRow.Cells(4).Value = oneProxy.typAnonymity.ToString()
+                        oRow.Cells(6).Value = oNewProxy.ProxyStatus.ToString()
+                        If oProx.eSpeed <> 0 And oProx.eType <> 0 Then oRow.Cells(5).Value = oProx.eSpeed.ToString() & " (" & oneProxy.intResponseTime & " ms)"
+                    End If
+                Next
+            End SyncLock
+        End If
+        If oProx.eType <> 0 And oProx.eSpeed <> 0 Then
+            oProx.sProxy = oneProxy.strIP & strPortSeparator & oneProxy.strPort
+            SyncLock AlreadyCheckedLock
+                dicAlreadyChecked(oProx.sProxy) = oProx
+            End SyncLock
+        End If
     End Sub
 
 End Class

@@ -160,10 +160,10 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                 CheckerStatus = CheckerRet
             Else
                 i = Shell(Application.StartupPath & "" & CheckerID & "" & LastLine & "" & strProxy & "" & StrSection & "" & IIf(ExtraOption, "", "") & "" & StrHWND, AppWinStyle.MinimizedNoFocus, False, -1)
-                ThreadEvents(LastLine).WaitOne(70000)
-                strip = CheckerProxy(LastLine)
-                strTime = CheckerLineInfo(LastLine)
-                CheckerStatus = CheckerResult(LastLine)
+                manualStartNewInstance(LastLine).WaitOne(70000)
+                strip = lastStartupReportText(LastLine)
+                strTime = lastStartupReportTextLower(LastLine)
+                CheckerStatus = lastServerDWN(LastLine)
             End If
 
             Return RETURN_STATUS.Success
@@ -269,6 +269,9 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                                             .ProxyStatus = PROXY_CHECK_STATUS.WaitForChecking
                                         End With
                                         ListNewProxy.Add(strbuf + "-" + strTemp, objNewProxy)
+                                        SyncLock lockListProxy
+                                            lstProxy.Add(strbuf & strPortSeparator & strTemp, New clsProxy With {.strIP = strbuf, .strPort = strTemp})
+                                        End SyncLock
                                         InputProxy.FoundCount += 1
 
                                         Me.DoSetRequest(objNewProxy)
@@ -474,6 +477,14 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                 ListNewProxy.Clear()
             End SyncLock
 
+            SyncLock lockListProxy
+                lstProxy.Clear()
+            End SyncLock
+
+            SyncLock AlreadyCheckedLock
+                dicAlreadyChecked.Clear()
+            End SyncLock
+
             ClearDataGridViewClientInfo()
             ClearDataGridViewStatus()
             Me.dgvShowNewIP.Rows.Clear()
@@ -482,8 +493,33 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
             Me.EnabledControl(True, False, True, True)
             Me.EnabledMenu(True, True, True, True)
             Me.EnabledControl(False, False, False, False, False)
+            Me.btnFinder.Text = LNG.btnStart
             DoStatusText("Đã dừng chương trình!")
             CurrentModeUse = ModeUse.STOP
         End If
+    End Sub
+
+    Private Sub ClearDataGridViewClientInfo()
+        SyncLock LockDataGridViewClientInfo
+            Me.dgvShowClient.Rows.Clear()
+        End SyncLock
+    End Sub
+
+    Private Sub ClearDataGridViewStatus()
+        SyncLock LockDataGridViewStatus
+            Me.dgvShowStatus.Rows.Clear()
+        End SyncLock
+    End Sub
+
+    Private Sub EnabledControl(ByVal bFinder As Boolean, ByVal bOption As Boolean, ByVal bClear As Boolean, ByVal bUpdate As Boolean)
+        DoEnableControls(bFinder, bOption, bClear, bUpdate)
+    End Sub
+
+    Private Sub EnabledControl(ByVal bGroup As Boolean, ByVal bSelectFile As Boolean, ByVal bOpenFile As Boolean, ByVal bNewer As Boolean, ByVal bClipboard As Boolean)
+        DoEnableControlsProxySource(bGroup, bSelectFile, bOpenFile, bNewer, bClipboard)
+    End Sub
+
+    Private Sub EnabledMenu(ByVal bAdd As Boolean, ByVal bRemove As Boolean, ByVal bEdit As Boolean, ByVal bSave As Boolean)
+        DoEnableControlsSearchInternet(bAdd, bRemove, bEdit, bSave)
     End Sub
 End Class

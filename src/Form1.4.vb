@@ -162,6 +162,10 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub DoEnableControlsProxySource()
+        DoEnableControlsProxySource(True, True, True, True, True)
+    End Sub
+
     Private Sub DoBtnOptionClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The options form is kept and reused, so its fields hold the last entered values when it
         ' is shown again.
@@ -447,12 +451,17 @@ Partial Public Class Form1
 
         ' With Wait set to False, Shell returns at once with the process ID. The response arrives
         ' only through the fields that the wait below reads.
-        Dim _iExitCode As Integer = Shell(Application.StartupPath & strApproximator_Exe & _
+        ' A helper that cannot be started leaves the reply empty, and the wait below times out.
+        Dim _iExitCode As Integer
+        Try
+            _iExitCode = Shell(Application.StartupPath & strApproximator_Exe & _
                 iCallbackId & " " & 1001 & " " & _
                 _sCmd & strAttrib_CmdEncoding & _sDefaultEncoding & " " & _
                 IIf(_bUseCookies, strAttrib_Cookies_Yes, "Default") & _
                 strAttrib_CmdCookies & _sCookies, _
                 AppWinStyle.MinimizedNoFocus, False)
+        Catch ex As Exception
+        End Try
 
         ' wait for the response, but at most until timeout
         m_evt_AllHttpRespRec.WaitOne(30 * 1000)
@@ -1035,6 +1044,226 @@ Partial Public Class Form1
     End Sub
 
 #End Region
+
+#End Region
+
+#Region "Search, settings and sources"
+
+    ''' <summary>
+    ''' Crawls the internet sources in the client slots and checks the proxies found, while the
+    ''' crawl goes on, in the checker threads.
+    ''' </summary>
+    Private Sub Do_Proxy_Search_Internet()
+        Me.Invoke(New voidDelegate(AddressOf DoPrepareSearchInternet))
+        RunSingleGUI()
+        DoEndSearch()
+    End Sub
+
+    ''' <summary>
+    ''' Checks the proxies of the local source files.
+    ''' </summary>
+    Private Sub Do_Proxy_Search_Local()
+        Dim _lstFiles As New List(Of String)
+        Me.Invoke(New voidDelegate(AddressOf DoPrepareSearch))
+        For Each _oRow As DataGridViewRow In Me.dgLocalSources.Rows
+            _lstFiles.Add(Path.Combine(Application.StartupPath, CStr(_oRow.Cells(0).Value)))
+        Next
+        DoFindProxiesInFiles(_lstFiles)
+        StartSingleGUI()
+        DoEndSearch()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the check list and tallies of an earlier search and shows the found total. Runs on
+    ''' the UI thread.
+    ''' </summary>
+    Private Sub DoPrepareSearch()
+        SyncLock lockListProxy
+            lstProxy.Clear()
+        End SyncLock
+        intHTTPSearch = 0
+        intHTTPSConnectSearch = 0
+        intHTTPSSSLSearch = 0
+        intSOCKS4Search = 0
+        If Me.dgvShowStatus.Rows.Count = 0 Then Me.dgvShowStatus.Rows.Add("Total: ", ListNewProxy.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Lists each internet source as a page to crawl, with its row. Runs on the UI thread.
+    ''' </summary>
+    Private Sub DoPrepareSearchInternet()
+        DoPrepareSearch()
+        SyncLock LockClientInfo
+            For Each _oRow As DataGridViewRow In Me.dgInternetSources.Rows
+                Dim _oClient As New ClientInfo
+                _oClient.ProxyUrl = CStr(_oRow.Cells(0).Value).Trim()
+                _oClient.ProxyHide = _oClient.ProxyUrl
+                _oClient.ProxyHideStr = GetProxyHide(_oClient.ProxyUrl)
+                If ClientList.ContainsKey(_oClient.ProxyUrl) Then Continue For
+                ClientList.Add(_oClient.ProxyUrl, _oClient)
+                Me.dgvShowClient.Rows.Add(_oClient.ProxyHideStr, _oClient.ProxyUrl, 0, CHECK_STATUS.Unprocessed.ToString(), 0)
+            Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Reads the ip:port entries of each file into the found list and the check list.
+    ''' </summary>
+    Private Sub DoFindProxiesInFiles(ByVal lstFiles As List(Of String))
+        For Each _sFile As String In lstFiles
+            Dim _oClient As New ClientInfo
+            _oClient.ProxyUrl = _sFile
+            _oClient.ProxyHide = _sFile
+            Try
+                FindIPAddressPath(_oClient, File.ReadAllText(_sFile))
+            Catch ex As Exception
+                DoStatusText(ex.Message)
+            End Try
+        Next
+    End Sub
+
+    Private Sub DoEndSearch()
+        eState = STATE.Stop
+        Me.Invoke(New Action(Sub() Me.btnFinder.Text = LNG.btnStart))
+    End Sub
+
+    ''' <summary>
+    ''' Writes the options, the filters and the addresses back into the settings file.
+    ''' </summary>
+    Private Sub DoStoreSettings()
+        Dim _sLines As New List(Of String)
+        _sLines.Add("# BrisaLor settings: the options, the filters and every address the program calls.")
+        _sLines.Add("ProxySourceUrls=" & IIf(strProxySourceUrls = g_csDefaultProxyListUrls.Replace(",", vbTab), String.Empty, g_sProxySourceUrls))
+        _sLines.Add("Fast=" & intSetFast)
+        _sLines.Add("Medium=" & intSetMedium)
+        _sLines.Add("Slow=" & intSetSlow)
+        _sLines.Add("TimeOutConnect=" & intSetTimeOutUrl)
+        _sLines.Add("TimeOutReadWrite=" & intSetTimeOutRespons)
+        _sLines.Add("TimeOutSearchUrl=" & intSetTimeOutSearchUrl)
+        _sLines.Add("NrLoopsActualPath=" & intSetNrLoopsActualPath)
+        _sLines.Add("CheckAnonymity=" & m_bSettings_OK)
+        _sLines.Add("CheckServer=" & bSettingsCheckServer)
+        _sLines.Add("UseRedirect=" & bSettingsCheckUseRedirect)
+        _sLines.Add("CheckCountryCode=" & bSettingsCheckCountryCode)
+        _sLines.Add("LevelTransparent=" & bProxyLevelTransparent)
+        _sLines.Add("LevelAnonymous=" & bProxyLevelAnonymous)
+        _sLines.Add("LevelElite=" & bProxyLevelElite)
+        _sLines.Add("SpeedFast=" & bProxySpeedFast)
+        _sLines.Add("SpeedMedium=" & bProxySpeedMedium)
+        _sLines.Add("SpeedSlow=" & bProxySpeedSlow)
+        _sLines.Add("AutoStart=" & CInt(dSettingsGlobal.eStart))
+        _sLines.Add("ProxyFile=" & Me.txtFileName.Text.Trim())
+        _sLines.Add("CountryUrl=" & strApprox_CountryOpt_Url)
+        _sLines.Add("UrlToCheck=" & strUrlTocCheck)
+        _sLines.Add("UrlToCheck02=" & strUrlTocCheck02)
+        _sLines.Add("UrlToCheck03=" & strUrlTocCheck03)
+        _sLines.Add("TestSearch01=" & strAttrib_TestSearch01)
+        _sLines.Add("TestSearch02=" & strAttrib_TestSearch02)
+        _sLines.Add("TestSearch03=" & strAttrib_TestSearch03)
+        _sLines.Add("JudgeUrl=" & strCheckURL)
+        _sLines.Add("MyAddress=" & strSearch)
+        _sLines.Add("UpdateUrl=" & updateInfo.strUpdateURL)
+        _sLines.Add("PurchaseUrl=" & URL_PURCHASE_ONLINE)
+        Try
+            File.WriteAllLines(Application.StartupPath & strSettingsFile, _sLines.ToArray())
+        Catch ex As Exception
+            DoStatusText(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the sources file: its addresses are the default internet sources, which stand unless
+    ''' the settings hold the user's own list (bIniSourceChanged). EX_UNKNOWN when it is missing.
+    ''' </summary>
+    Private Function DoLoadProxySourcesFile(ByVal bIniSourceChanged As Boolean) As RETVAL
+        Dim _sFile As String = Application.StartupPath & strSourcesFile
+        If File.Exists(_sFile) = False Then
+            Return RETVAL.EX_UNKNOWN
+        End If
+        Dim _lstUrls As New List(Of String)
+        For Each _sLine As String In File.ReadAllLines(_sFile)
+            If _sLine.Trim().ToLower().StartsWith(strUrlPrefix02) Then _lstUrls.Add(_sLine.Trim())
+        Next
+        g_csDefaultProxyListUrls = String.Join(",", _lstUrls.ToArray())
+        If bIniSourceChanged = False Then
+            strProxySourceUrls = String.Join(vbTab, _lstUrls.ToArray())
+        End If
+        DoReadProxySourcesFile()
+        Return RETVAL.Ok
+    End Function
+
+    ''' <summary>
+    ''' Lists the internet sources (strProxySourceUrls) and the local source files named in the
+    ''' sources file (its lines that are not addresses or # comments).
+    ''' </summary>
+    Private Sub DoReadProxySourcesFile()
+        Dim _sFile As String = Application.StartupPath & strSourcesFile
+        Me.dgInternetSources.Rows.Clear()
+        Me.dgLocalSources.Rows.Clear()
+        For Each _sUrl As String In strProxySourceUrls.Split(CChar(vbTab))
+            If _sUrl.Trim() <> String.Empty Then Me.dgInternetSources.Rows.Add(_sUrl.Trim())
+        Next
+        If File.Exists(_sFile) Then
+            For Each _sLine As String In File.ReadAllLines(_sFile)
+                _sLine = _sLine.Trim()
+                If _sLine <> String.Empty And _sLine.StartsWith("#") = False And _sLine.ToLower().StartsWith(strUrlPrefix02) = False Then
+                    Me.dgLocalSources.Rows.Add(_sLine)
+                End If
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The autostart: checks the proxies of the saved list again. bArgs(0) empties the found list
+    ''' first, bArgs(1) starts the check.
+    ''' </summary>
+    Private Sub DoLoadProxysFile(ByVal objArgs As Object)
+        Dim _bArgs As Boolean() = CType(objArgs, Boolean())
+        Dim _sFile As String = CStr(Me.Invoke(New Func(Of String)(Function() Me.txtFileName.Text.Trim())))
+        If File.Exists(_sFile) = False Then Exit Sub
+        If _bArgs(0) Then
+            SyncLock LockListNewProxy
+                ListNewProxy.Clear()
+            End SyncLock
+        End If
+        Me.Invoke(New voidDelegate(AddressOf DoPrepareSearch))
+        DoFindProxiesInFiles(New List(Of String)(New String() {_sFile}))
+        If _bArgs(1) Then StartSingleGUI()
+    End Sub
+
+    ''' <summary>
+    ''' Counts the proxies of the saved list when it was written in the last two minutes; the hand
+    ''' over to the autopilot is offered only then.
+    ''' </summary>
+    Private Sub DoReadListNewerThan2MinutesCount()
+        Dim _sFile As String = CStr(Me.Invoke(New Func(Of String)(Function() Me.txtFileName.Text.Trim())))
+        Dim _iCount As Integer = 0
+        If File.Exists(_sFile) AndAlso File.GetLastWriteTime(_sFile) > Now.AddMinutes(-2) Then
+            For Each _sLine As String In File.ReadAllLines(_sFile)
+                If _sLine.Trim() <> String.Empty Then _iCount += 1
+            Next
+        End If
+        eLastProxCheckCount = _iCount
+        Me.Invoke(New Action(Sub() Me.btnProxies3NewerSelectedFile.Visible = eLastProxCheckCount > 0))
+    End Sub
+
+    Private Sub DoSetUserInfo(ByVal sName As String, ByVal sValue As String)
+        If Me.Label1.InvokeRequired Then
+            Me.Invoke(New SetTextPairDelegate(AddressOf DoSetUserInfo), New Object() {sName, sValue})
+        Else
+            Me.Label1.Text = sName & ": " & sValue.Trim()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Hands the list to the autopilot: the record beside the program names the mode, the number
+    ''' of newer proxies and the list file, for the autopilot to take over when this program ends.
+    ''' </summary>
+    Private Sub DoShutDownAutoPilot(ByVal eMode As AUTOPILOT_MODE, ByVal iCount As Integer, ByVal sFile As String)
+        File.WriteAllLines(Application.StartupPath & strAutoPilotFile, New String() {
+            "Mode=" & eMode.ToString(), "Count=" & iCount, "File=" & sFile,
+            "Time=" & Now.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)})
+    End Sub
 
 #End Region
 

@@ -186,6 +186,55 @@ Partial Public Class Form1
 
 #End Region
 
+#Region "Proxy list and licence"
+
+    Private Sub AddProxyToConfGrid(ByVal proxy As FreeNet_Translator)
+        If dtgConfProxies.InvokeRequired Then
+            dtgConfProxies.Invoke(New AddConfProxyDelegate(AddressOf AddProxyToConfGrid), New Object() {proxy})
+        Else
+            dtgConfProxies.Rows.Add(proxy.proxy_ip, proxy.proxy_port, proxy.proxy_username, proxy.proxy_userpassword, _
+                proxy.proxy_type.ToString(), String.Empty, proxy.proxy_status.ToString(), String.Empty, String.Empty)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the loaded proxy list again: flag3 rebuilds the grid from Quick_ConfData, flag4 leaves
+    ''' no row selected. flag1 and flag2 concern the connections list, which this program keeps no
+    ''' entries for.
+    ''' </summary>
+    Private Sub ConSyncList(ByVal flag1 As Boolean, ByVal flag2 As Boolean, ByVal flag3 As Boolean, ByVal flag4 As Boolean)
+        If dtgConfProxies.InvokeRequired Then
+            dtgConfProxies.Invoke(New ConSyncListDelegate(AddressOf ConSyncList), New Object() {flag1, flag2, flag3, flag4})
+            Exit Sub
+        End If
+        If flag3 Then
+            SyncLock SyncList
+                dtgConfProxies.Rows.Clear()
+                For Each _kvp As KeyValuePair(Of String, FreeNet_Translator) In Quick_ConfData
+                    AddProxyToConfGrid(_kvp.Value)
+                Next
+            End SyncLock
+        End If
+        If flag4 Then dtgConfProxies.ClearSelection()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the periodic licence record (the first run is recorded there) and sets the licence
+    ''' state and the account from it: only a key that passes the check makes a paid licence.
+    ''' </summary>
+    Private Sub RefreshLicense()
+        g_PeriodicLic.ResumePeriodicLicenseInfo()
+        If g_PeriodicLic.licenseKey <> String.Empty AndAlso g_PeriodicLic.ValidateLicenseKey() = LicenseError.LIC_ERR_SUCCESS Then
+            myLicense.Status = LicenseStatus.PeriodicLicense
+            g_clsUserAccount.AccountType = eUserAccountType.Paid
+        Else
+            myLicense.Status = LicenseStatus.TrialLimited
+            g_clsUserAccount.AccountType = eUserAccountType.Free
+        End If
+    End Sub
+
+#End Region
+
 #Region "Delegates"
     Private Delegate Sub AddConfProxyDelegate(ByVal proxy As FreeNet_Translator)
     Private Delegate Sub UpdateConfProxyDelegate(ByVal proxy As FreeNet_Translator)

@@ -5,7 +5,7 @@ Partial Class Form1
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.FormClosing, MyBase.Load
+    Private Sub InitializeComponent()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
@@ -29,8 +29,8 @@ Partial Class Form1
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button4 = New System.Windows.Forms.Button
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
-        Me.SSreadTXT = New System.Windows.Forms.ToolStripStatusLabel
-        Me.SSreadPrimaryProxy = New System.Windows.Forms.ToolStripStatusLabel
+        Me.lblStatusText = New System.Windows.Forms.ToolStripStatusLabel
+        Me.lblMode = New System.Windows.Forms.ToolStripStatusLabel
         Me.dgLog = New System.Windows.Forms.DataGridView
         Me.dgsMasterID = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dgsProxyServer = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -82,6 +82,96 @@ Partial Class Form1
         Me.dpPortNum = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dpDuration = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dpPool = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.menuExportImport = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.grpProxySource = New System.Windows.Forms.GroupBox
+        Me.gpExportProxyType = New System.Windows.Forms.GroupBox
+        Me.rdbProxyLevelTransparent = New System.Windows.Forms.CheckBox
+        Me.rdbProxyLevelAnonymous = New System.Windows.Forms.CheckBox
+        Me.rdbProxyLevelElite = New System.Windows.Forms.CheckBox
+        Me.gpExportProxySpeed = New System.Windows.Forms.GroupBox
+        Me.rdbProxySpeedFast = New System.Windows.Forms.CheckBox
+        Me.rdbProxySpeedMedium = New System.Windows.Forms.CheckBox
+        Me.rdbProxySpeedSlow = New System.Windows.Forms.CheckBox
+        Me.rdbSortingRandom = New System.Windows.Forms.CheckBox
+        Me.tabExport = New System.Windows.Forms.TabControl
+        Me.tpgExportFile = New System.Windows.Forms.TabPage
+        Me.txtFileName = New System.Windows.Forms.TextBox
+        Me.btnSelectOutputFile = New System.Windows.Forms.Button
+        Me.btnLoadProxiesFromFile = New System.Windows.Forms.Button
+        Me.btnProxies3NewerSelectedFile = New System.Windows.Forms.Button
+        Me.lblLimitInfo = New System.Windows.Forms.Label
+        Me.tpgClipboard = New System.Windows.Forms.TabPage
+        Me.btnProxiesAlive2Clipboard = New System.Windows.Forms.Button
+        Me.dlgSaveProxyFile = New System.Windows.Forms.SaveFileDialog
+        Me.mainSplitter = New System.Windows.Forms.SplitContainer
+        Me.tabMainTab = New System.Windows.Forms.TabControl
+        Me.tabInternetSource = New System.Windows.Forms.TabPage
+        Me.dgInternetSources = New System.Windows.Forms.DataGridView
+        Me.btnAddInternetSource = New System.Windows.Forms.Button
+        Me.btnRemoveInternetSource = New System.Windows.Forms.Button
+        Me.btnSaveInternetSources = New System.Windows.Forms.Button
+        Me.tabLocalSource = New System.Windows.Forms.TabPage
+        Me.dgLocalSources = New System.Windows.Forms.DataGridView
+        Me.tabCheckProxysource = New System.Windows.Forms.TabPage
+        Me.tabSubTab = New System.Windows.Forms.TabControl
+        Me.tabPageExtended = New System.Windows.Forms.TabPage
+        Me.btnFinder = New System.Windows.Forms.Button
+        Me.btnOption = New System.Windows.Forms.Button
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.btnUpdate = New System.Windows.Forms.Button
+        Me.cmdaddlicense = New System.Windows.Forms.Button
+        Me.cmdHomepage = New System.Windows.Forms.Button
+        Me.chkinsecure = New System.Windows.Forms.CheckBox
+        Me.tabMain = New System.Windows.Forms.TabControl
+        Me.tpgScraper = New System.Windows.Forms.TabPage
+        Me.dgvShowClient = New System.Windows.Forms.DataGridView
+        Me.colDomain = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colUrlProxySource = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colChildPageCount = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colProxySourceStatus = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colProxyCount = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.dgvShowNewIP = New System.Windows.Forms.DataGridView
+        Me.dgvShowStatus = New System.Windows.Forms.DataGridView
+        Me.colSysParamName = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colSysParamValue = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.lbsTotalFoundProxy = New System.Windows.Forms.Label
+        Me.tabProxyFind = New System.Windows.Forms.TabPage
+        Me.chkHttp = New System.Windows.Forms.CheckBox
+        Me.chkHttpsConnect = New System.Windows.Forms.CheckBox
+        Me.chkHttpsSSL = New System.Windows.Forms.CheckBox
+        Me.chkSOCKS4 = New System.Windows.Forms.CheckBox
+        Me.chkSOCKS4A = New System.Windows.Forms.CheckBox
+        Me.chkSOCKS5 = New System.Windows.Forms.CheckBox
+        Me.chkSearchAfterHidden = New System.Windows.Forms.CheckBox
+        Me.btnSearchNext = New System.Windows.Forms.Button
+        Me.lblSearchAfter = New System.Windows.Forms.Label
+        Me.dtgSortBy = New System.Windows.Forms.DataGridView
+        Me.tabProxyCheck = New System.Windows.Forms.TabPage
+        Me.dtgProxies = New System.Windows.Forms.DataGridView
+        Me.tabMainDebug = New System.Windows.Forms.TabPage
+        Me.tabDebug = New System.Windows.Forms.TabControl
+        Me.tabProxiesInfo = New System.Windows.Forms.TabPage
+        Me.dtgProxiesInfo = New System.Windows.Forms.DataGridView
+        Me.tabSocketInfo = New System.Windows.Forms.TabPage
+        Me.tabGeoStuff = New System.Windows.Forms.TabPage
+        Me.tabRawAttributes = New System.Windows.Forms.TabPage
+        Me.Tpagecon = New System.Windows.Forms.TabPage
+        Me.tpageconfig = New System.Windows.Forms.TabPage
+        Me.txtConfFile = New System.Windows.Forms.TextBox
+        Me.cmdbrwsConf = New System.Windows.Forms.Button
+        Me.cmdDeleteProxy = New System.Windows.Forms.Button
+        Me.lblProxyListFormat = New System.Windows.Forms.Label
+        Me.dtgConfProxies = New System.Windows.Forms.DataGridView
+        Me.colIpAddress = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colPort = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colUsername = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colPassword = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colAnonymity = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colCountry = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colStatus = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colCheckTime = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colSpeed = New System.Windows.Forms.DataGridViewTextBoxColumn
         CType(Me.dgPrimaryProxies, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgSecondaryProxies, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.StatusStrip1.SuspendLayout()
@@ -273,7 +363,7 @@ Partial Class Form1
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SSreadTXT, Me.SSreadPrimaryProxy})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblStatusText, Me.lblMode})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 488)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(834, 22)
@@ -282,21 +372,21 @@ Partial Class Form1
         Me.StatusStrip1.TabIndex = 53
         Me.StatusStrip1.Text = "StatusStrip1"
         '
-        'SSreadTXT
+        'lblStatusText
         '
-        Me.SSreadTXT.AutoSize = False
-        Me.SSreadTXT.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
-        Me.SSreadTXT.Name = "SSreadTXT"
-        Me.SSreadTXT.Size = New System.Drawing.Size(100, 17)
-        Me.SSreadTXT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblStatusText.AutoSize = False
+        Me.lblStatusText.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
+        Me.lblStatusText.Name = "lblStatusText"
+        Me.lblStatusText.Size = New System.Drawing.Size(700, 17)
+        Me.lblStatusText.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'SSreadPrimaryProxy
+        'lblMode
         '
-        Me.SSreadPrimaryProxy.AutoSize = False
-        Me.SSreadPrimaryProxy.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
-        Me.SSreadPrimaryProxy.Name = "SSreadPrimaryProxy"
-        Me.SSreadPrimaryProxy.Size = New System.Drawing.Size(150, 17)
-        Me.SSreadPrimaryProxy.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblMode.AutoSize = False
+        Me.lblMode.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
+        Me.lblMode.Name = "lblMode"
+        Me.lblMode.Size = New System.Drawing.Size(250, 17)
+        Me.lblMode.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'dgLog
         '
@@ -617,6 +707,8 @@ Partial Class Form1
         Me.TabControl1.Controls.Add(Me.TabPage8)
         Me.TabControl1.Controls.Add(Me.TabPage6)
         Me.TabControl1.Controls.Add(Me.TabPage7)
+        Me.TabControl1.Controls.Add(Me.Tpagecon)
+        Me.TabControl1.Controls.Add(Me.tpageconfig)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.TabControl1.Location = New System.Drawing.Point(3, 80)
         Me.TabControl1.Name = "TabControl1"
@@ -865,11 +957,453 @@ Partial Class Form1
         Me.dpPool.Visible = False
         Me.dpPool.Width = 70
         '
+        'menuExportImport
+        '
+        Me.menuExportImport.Controls.Add(Me.tabExport)
+        Me.menuExportImport.Controls.Add(Me.grpProxySource)
+        Me.menuExportImport.Controls.Add(Me.Label1)
+        Me.menuExportImport.Dock = System.Windows.Forms.DockStyle.Right
+        Me.menuExportImport.Name = "menuExportImport"
+        Me.menuExportImport.Size = New System.Drawing.Size(330, 888)
+        Me.Label1.Location = New System.Drawing.Point(6, 380)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(318, 24)
+        '
+        'grpProxySource
+        '
+        Me.grpProxySource.Controls.Add(Me.gpExportProxyType)
+        Me.grpProxySource.Controls.Add(Me.gpExportProxySpeed)
+        Me.grpProxySource.Controls.Add(Me.rdbSortingRandom)
+        Me.grpProxySource.Location = New System.Drawing.Point(3, 3)
+        Me.grpProxySource.Name = "grpProxySource"
+        Me.grpProxySource.Size = New System.Drawing.Size(324, 160)
+        Me.grpProxySource.Text = "Checked proxies"
+        '
+        'gpExportProxyType
+        '
+        Me.gpExportProxyType.Controls.Add(Me.rdbProxyLevelTransparent)
+        Me.gpExportProxyType.Controls.Add(Me.rdbProxyLevelAnonymous)
+        Me.gpExportProxyType.Controls.Add(Me.rdbProxyLevelElite)
+        Me.gpExportProxyType.Location = New System.Drawing.Point(6, 20)
+        Me.gpExportProxyType.Name = "gpExportProxyType"
+        Me.gpExportProxyType.Size = New System.Drawing.Size(150, 100)
+        Me.gpExportProxyType.Text = "Type"
+        Me.rdbProxyLevelTransparent.Location = New System.Drawing.Point(8, 20)
+        Me.rdbProxyLevelTransparent.Name = "rdbProxyLevelTransparent"
+        Me.rdbProxyLevelTransparent.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxyLevelTransparent.Text = "Transparent"
+        Me.rdbProxyLevelAnonymous.Location = New System.Drawing.Point(8, 45)
+        Me.rdbProxyLevelAnonymous.Name = "rdbProxyLevelAnonymous"
+        Me.rdbProxyLevelAnonymous.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxyLevelAnonymous.Text = "Anonymous"
+        Me.rdbProxyLevelElite.Location = New System.Drawing.Point(8, 70)
+        Me.rdbProxyLevelElite.Name = "rdbProxyLevelElite"
+        Me.rdbProxyLevelElite.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxyLevelElite.Text = "Elite"
+        '
+        'gpExportProxySpeed
+        '
+        Me.gpExportProxySpeed.Controls.Add(Me.rdbProxySpeedFast)
+        Me.gpExportProxySpeed.Controls.Add(Me.rdbProxySpeedMedium)
+        Me.gpExportProxySpeed.Controls.Add(Me.rdbProxySpeedSlow)
+        Me.gpExportProxySpeed.Location = New System.Drawing.Point(166, 20)
+        Me.gpExportProxySpeed.Name = "gpExportProxySpeed"
+        Me.gpExportProxySpeed.Size = New System.Drawing.Size(150, 100)
+        Me.gpExportProxySpeed.Text = "Speed"
+        Me.rdbProxySpeedFast.Location = New System.Drawing.Point(8, 20)
+        Me.rdbProxySpeedFast.Name = "rdbProxySpeedFast"
+        Me.rdbProxySpeedFast.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxySpeedFast.Text = "Fast"
+        Me.rdbProxySpeedMedium.Location = New System.Drawing.Point(8, 45)
+        Me.rdbProxySpeedMedium.Name = "rdbProxySpeedMedium"
+        Me.rdbProxySpeedMedium.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxySpeedMedium.Text = "Medium"
+        Me.rdbProxySpeedSlow.Location = New System.Drawing.Point(8, 70)
+        Me.rdbProxySpeedSlow.Name = "rdbProxySpeedSlow"
+        Me.rdbProxySpeedSlow.Size = New System.Drawing.Size(136, 24)
+        Me.rdbProxySpeedSlow.Text = "Slow"
+        Me.rdbSortingRandom.Location = New System.Drawing.Point(14, 126)
+        Me.rdbSortingRandom.Name = "rdbSortingRandom"
+        Me.rdbSortingRandom.Size = New System.Drawing.Size(300, 24)
+        Me.rdbSortingRandom.Text = "Shuffle the saved list"
+        '
+        'tabExport
+        '
+        Me.tabExport.Controls.Add(Me.tpgExportFile)
+        Me.tabExport.Controls.Add(Me.tpgClipboard)
+        Me.tabExport.Location = New System.Drawing.Point(3, 170)
+        Me.tabExport.Name = "tabExport"
+        Me.tabExport.Size = New System.Drawing.Size(324, 200)
+        Me.tpgExportFile.Controls.Add(Me.txtFileName)
+        Me.tpgExportFile.Controls.Add(Me.btnSelectOutputFile)
+        Me.tpgExportFile.Controls.Add(Me.btnLoadProxiesFromFile)
+        Me.tpgExportFile.Controls.Add(Me.btnProxies3NewerSelectedFile)
+        Me.tpgExportFile.Controls.Add(Me.lblLimitInfo)
+        Me.tpgExportFile.Name = "tpgExportFile"
+        Me.tpgExportFile.Text = "File"
+        Me.txtFileName.Location = New System.Drawing.Point(6, 8)
+        Me.txtFileName.Name = "txtFileName"
+        Me.txtFileName.Size = New System.Drawing.Size(300, 23)
+        Me.btnSelectOutputFile.Location = New System.Drawing.Point(6, 38)
+        Me.btnSelectOutputFile.Name = "btnSelectOutputFile"
+        Me.btnSelectOutputFile.Size = New System.Drawing.Size(96, 28)
+        Me.btnSelectOutputFile.Text = "Save as ..."
+        Me.btnLoadProxiesFromFile.Location = New System.Drawing.Point(108, 38)
+        Me.btnLoadProxiesFromFile.Name = "btnLoadProxiesFromFile"
+        Me.btnLoadProxiesFromFile.Size = New System.Drawing.Size(96, 28)
+        Me.btnLoadProxiesFromFile.Text = "Open"
+        Me.btnProxies3NewerSelectedFile.Location = New System.Drawing.Point(210, 38)
+        Me.btnProxies3NewerSelectedFile.Name = "btnProxies3NewerSelectedFile"
+        Me.btnProxies3NewerSelectedFile.Size = New System.Drawing.Size(96, 28)
+        Me.btnProxies3NewerSelectedFile.Text = "Autopilot"
+        Me.lblLimitInfo.Location = New System.Drawing.Point(6, 74)
+        Me.lblLimitInfo.Name = "lblLimitInfo"
+        Me.lblLimitInfo.Size = New System.Drawing.Size(300, 44)
+        Me.tpgClipboard.Controls.Add(Me.btnProxiesAlive2Clipboard)
+        Me.tpgClipboard.Name = "tpgClipboard"
+        Me.tpgClipboard.Text = "Clipboard"
+        Me.btnProxiesAlive2Clipboard.Location = New System.Drawing.Point(6, 8)
+        Me.btnProxiesAlive2Clipboard.Name = "btnProxiesAlive2Clipboard"
+        Me.btnProxiesAlive2Clipboard.Size = New System.Drawing.Size(200, 28)
+        Me.btnProxiesAlive2Clipboard.Text = "Copy alive proxies"
+        '
+        'mainSplitter
+        '
+        Me.mainSplitter.Location = New System.Drawing.Point(0, 488)
+        Me.mainSplitter.Name = "mainSplitter"
+        Me.mainSplitter.Size = New System.Drawing.Size(834, 400)
+        Me.mainSplitter.SplitterDistance = 420
+        Me.mainSplitter.Panel1.Controls.Add(Me.tabMainTab)
+        Me.mainSplitter.Panel1.Controls.Add(Me.btnFinder)
+        Me.mainSplitter.Panel1.Controls.Add(Me.btnOption)
+        Me.mainSplitter.Panel1.Controls.Add(Me.btnClear)
+        Me.mainSplitter.Panel1.Controls.Add(Me.btnUpdate)
+        Me.mainSplitter.Panel1.Controls.Add(Me.cmdaddlicense)
+        Me.mainSplitter.Panel1.Controls.Add(Me.cmdHomepage)
+        Me.mainSplitter.Panel1.Controls.Add(Me.chkinsecure)
+        Me.mainSplitter.Panel2.Controls.Add(Me.tabMain)
+        '
+        'tabMainTab
+        '
+        Me.tabMainTab.Controls.Add(Me.tabInternetSource)
+        Me.tabMainTab.Controls.Add(Me.tabLocalSource)
+        Me.tabMainTab.Controls.Add(Me.tabCheckProxysource)
+        Me.tabMainTab.Location = New System.Drawing.Point(0, 0)
+        Me.tabMainTab.Name = "tabMainTab"
+        Me.tabMainTab.Size = New System.Drawing.Size(420, 330)
+        Me.tabInternetSource.Controls.Add(Me.dgInternetSources)
+        Me.tabInternetSource.Controls.Add(Me.btnAddInternetSource)
+        Me.tabInternetSource.Controls.Add(Me.btnRemoveInternetSource)
+        Me.tabInternetSource.Controls.Add(Me.btnSaveInternetSources)
+        Me.tabInternetSource.Name = "tabInternetSource"
+        Me.tabInternetSource.Text = "Internet sources"
+        Me.dgInternetSources.AllowUserToAddRows = False
+        Me.dgInternetSources.Columns.Add("colInternetSource", "Address")
+        Me.dgInternetSources.Columns(0).Width = 380
+        Me.dgInternetSources.Location = New System.Drawing.Point(3, 3)
+        Me.dgInternetSources.Name = "dgInternetSources"
+        Me.dgInternetSources.RowHeadersVisible = False
+        Me.dgInternetSources.Size = New System.Drawing.Size(405, 255)
+        Me.btnAddInternetSource.Location = New System.Drawing.Point(3, 264)
+        Me.btnAddInternetSource.Name = "btnAddInternetSource"
+        Me.btnAddInternetSource.Size = New System.Drawing.Size(80, 28)
+        Me.btnAddInternetSource.Text = "Add"
+        Me.btnRemoveInternetSource.Location = New System.Drawing.Point(88, 264)
+        Me.btnRemoveInternetSource.Name = "btnRemoveInternetSource"
+        Me.btnRemoveInternetSource.Size = New System.Drawing.Size(80, 28)
+        Me.btnRemoveInternetSource.Text = "Remove"
+        Me.btnSaveInternetSources.Location = New System.Drawing.Point(173, 264)
+        Me.btnSaveInternetSources.Name = "btnSaveInternetSources"
+        Me.btnSaveInternetSources.Size = New System.Drawing.Size(80, 28)
+        Me.btnSaveInternetSources.Text = "Save"
+        Me.tabLocalSource.Controls.Add(Me.dgLocalSources)
+        Me.tabLocalSource.Name = "tabLocalSource"
+        Me.tabLocalSource.Text = "Local sources"
+        Me.dgLocalSources.AllowUserToAddRows = False
+        Me.dgLocalSources.Columns.Add("colLocalSource", "File")
+        Me.dgLocalSources.Columns(0).Width = 380
+        Me.dgLocalSources.Location = New System.Drawing.Point(3, 3)
+        Me.dgLocalSources.Name = "dgLocalSources"
+        Me.dgLocalSources.RowHeadersVisible = False
+        Me.dgLocalSources.Size = New System.Drawing.Size(405, 289)
+        Me.tabCheckProxysource.Controls.Add(Me.tabSubTab)
+        Me.tabCheckProxysource.Name = "tabCheckProxysource"
+        Me.tabCheckProxysource.Text = "Check proxy source"
+        Me.tabSubTab.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabSubTab.Name = "tabSubTab"
+        Me.tabPageExtended.Name = "tabPageExtended"
+        Me.tabPageExtended.Text = "Extended"
+        '
+        'btnFinder
+        '
+        Me.btnFinder.Location = New System.Drawing.Point(3, 334)
+        Me.btnFinder.Name = "btnFinder"
+        Me.btnFinder.Size = New System.Drawing.Size(96, 28)
+        Me.btnFinder.Text = LNG.btnStart
+        Me.btnOption.Location = New System.Drawing.Point(104, 334)
+        Me.btnOption.Name = "btnOption"
+        Me.btnOption.Size = New System.Drawing.Size(96, 28)
+        Me.btnOption.Text = "Options"
+        Me.btnClear.Location = New System.Drawing.Point(205, 334)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(96, 28)
+        Me.btnClear.Text = "Clear"
+        Me.btnUpdate.Location = New System.Drawing.Point(306, 334)
+        Me.btnUpdate.Name = "btnUpdate"
+        Me.btnUpdate.Size = New System.Drawing.Size(96, 28)
+        Me.btnUpdate.Text = "Update"
+        Me.cmdaddlicense.Location = New System.Drawing.Point(3, 366)
+        Me.cmdaddlicense.Name = "cmdaddlicense"
+        Me.cmdaddlicense.Size = New System.Drawing.Size(96, 28)
+        Me.cmdaddlicense.Text = "License"
+        Me.cmdHomepage.Location = New System.Drawing.Point(104, 366)
+        Me.cmdHomepage.Name = "cmdHomepage"
+        Me.cmdHomepage.Size = New System.Drawing.Size(96, 28)
+        Me.cmdHomepage.Text = "Homepage"
+        Me.chkinsecure.Location = New System.Drawing.Point(210, 368)
+        Me.chkinsecure.Name = "chkinsecure"
+        Me.chkinsecure.Size = New System.Drawing.Size(190, 24)
+        Me.chkinsecure.Text = "Insecure (any certificate)"
+        '
+        'tabMain
+        '
+        Me.tabMain.Controls.Add(Me.tpgScraper)
+        Me.tabMain.Controls.Add(Me.tabProxyFind)
+        Me.tabMain.Controls.Add(Me.tabProxyCheck)
+        Me.tabMain.Controls.Add(Me.tabMainDebug)
+        Me.tabMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabMain.Name = "tabMain"
+        Me.tpgScraper.Controls.Add(Me.dgvShowClient)
+        Me.tpgScraper.Controls.Add(Me.dgvShowNewIP)
+        Me.tpgScraper.Controls.Add(Me.dgvShowStatus)
+        Me.tpgScraper.Controls.Add(Me.lbsTotalFoundProxy)
+        Me.tpgScraper.Name = "tpgScraper"
+        Me.tpgScraper.Text = "Search"
+        '
+        'dgvShowClient
+        '
+        Me.dgvShowClient.AllowUserToAddRows = False
+        Me.dgvShowClient.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDomain, Me.colUrlProxySource, Me.colChildPageCount, Me.colProxySourceStatus, Me.colProxyCount})
+        Me.dgvShowClient.Location = New System.Drawing.Point(3, 3)
+        Me.dgvShowClient.Name = "dgvShowClient"
+        Me.dgvShowClient.ReadOnly = True
+        Me.dgvShowClient.RowHeadersVisible = False
+        Me.dgvShowClient.Size = New System.Drawing.Size(395, 110)
+        Me.colDomain.HeaderText = "Domain"
+        Me.colDomain.Name = "colDomain"
+        Me.colUrlProxySource.HeaderText = "Url"
+        Me.colUrlProxySource.Name = "colUrlProxySource"
+        Me.colChildPageCount.HeaderText = "Child pages"
+        Me.colChildPageCount.Name = "colChildPageCount"
+        ' The status column has no name: the grid's updates find it by the empty name.
+        Me.colProxySourceStatus.HeaderText = "Status"
+        Me.colProxyCount.HeaderText = "Proxies"
+        Me.colProxyCount.Name = "colProxyCount"
+        '
+        'dgvShowNewIP
+        '
+        Me.dgvShowNewIP.AllowUserToAddRows = False
+        Me.dgvShowNewIP.Columns.Add("colNewIP", "IP")
+        Me.dgvShowNewIP.Columns.Add("colNewPort", "Port")
+        Me.dgvShowNewIP.Columns.Add("colNewHost", "Host")
+        Me.dgvShowNewIP.Columns.Add("colNewCountry", "Country")
+        Me.dgvShowNewIP.Columns.Add("colNewType", "Type")
+        Me.dgvShowNewIP.Columns.Add("colNewSpeed", "Speed")
+        Me.dgvShowNewIP.Columns.Add(New System.Windows.Forms.DataGridViewTextBoxColumn With {.HeaderText = "Status"})
+        Me.dgvShowNewIP.Location = New System.Drawing.Point(3, 116)
+        Me.dgvShowNewIP.Name = "dgvShowNewIP"
+        Me.dgvShowNewIP.ReadOnly = True
+        Me.dgvShowNewIP.RowHeadersVisible = False
+        Me.dgvShowNewIP.Size = New System.Drawing.Size(395, 180)
+        '
+        'dgvShowStatus
+        '
+        Me.dgvShowStatus.AllowUserToAddRows = False
+        Me.dgvShowStatus.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colSysParamName, Me.colSysParamValue})
+        Me.dgvShowStatus.Location = New System.Drawing.Point(3, 300)
+        Me.dgvShowStatus.Name = "dgvShowStatus"
+        Me.dgvShowStatus.ReadOnly = True
+        Me.dgvShowStatus.RowHeadersVisible = False
+        Me.dgvShowStatus.Size = New System.Drawing.Size(205, 62)
+        Me.colSysParamName.HeaderText = "Name"
+        Me.colSysParamName.Name = "colSysParamName"
+        Me.colSysParamValue.HeaderText = "Value"
+        Me.colSysParamValue.Name = "colSysParamValue"
+        Me.lbsTotalFoundProxy.Location = New System.Drawing.Point(214, 300)
+        Me.lbsTotalFoundProxy.Name = "lbsTotalFoundProxy"
+        Me.lbsTotalFoundProxy.Size = New System.Drawing.Size(184, 40)
+        Me.lbsTotalFoundProxy.Text = "Tổng số Proxy được tìm thấy: 0"
+        '
+        'tabProxyFind
+        '
+        Me.tabProxyFind.Controls.Add(Me.chkHttp)
+        Me.tabProxyFind.Controls.Add(Me.chkHttpsConnect)
+        Me.tabProxyFind.Controls.Add(Me.chkHttpsSSL)
+        Me.tabProxyFind.Controls.Add(Me.chkSOCKS4)
+        Me.tabProxyFind.Controls.Add(Me.chkSOCKS4A)
+        Me.tabProxyFind.Controls.Add(Me.chkSOCKS5)
+        Me.tabProxyFind.Controls.Add(Me.chkSearchAfterHidden)
+        Me.tabProxyFind.Controls.Add(Me.btnSearchNext)
+        Me.tabProxyFind.Controls.Add(Me.lblSearchAfter)
+        Me.tabProxyFind.Controls.Add(Me.dtgSortBy)
+        Me.tabProxyFind.Name = "tabProxyFind"
+        Me.tabProxyFind.Text = "Find"
+        Me.chkHttp.Location = New System.Drawing.Point(6, 6)
+        Me.chkHttp.Name = "chkHttp"
+        Me.chkHttp.Text = strHTTP
+        Me.chkHttpsConnect.Location = New System.Drawing.Point(6, 30)
+        Me.chkHttpsConnect.Name = "chkHttpsConnect"
+        Me.chkHttpsConnect.Text = "HTTPS connect"
+        Me.chkHttpsSSL.Location = New System.Drawing.Point(6, 54)
+        Me.chkHttpsSSL.Name = "chkHttpsSSL"
+        Me.chkHttpsSSL.Text = "HTTPS SSL"
+        Me.chkSOCKS4.Location = New System.Drawing.Point(6, 78)
+        Me.chkSOCKS4.Name = "chkSOCKS4"
+        Me.chkSOCKS4.Text = strSOCKS4
+        Me.chkSOCKS4A.Location = New System.Drawing.Point(6, 102)
+        Me.chkSOCKS4A.Name = "chkSOCKS4A"
+        Me.chkSOCKS4A.Text = "SOCKS4A"
+        Me.chkSOCKS5.Location = New System.Drawing.Point(6, 126)
+        Me.chkSOCKS5.Name = "chkSOCKS5"
+        Me.chkSOCKS5.Text = strSOCKS5
+        Me.chkSearchAfterHidden.Location = New System.Drawing.Point(150, 6)
+        Me.chkSearchAfterHidden.Name = "chkSearchAfterHidden"
+        Me.chkSearchAfterHidden.Size = New System.Drawing.Size(240, 24)
+        Me.chkSearchAfterHidden.Text = "Search hidden proxies too"
+        Me.btnSearchNext.Location = New System.Drawing.Point(150, 34)
+        Me.btnSearchNext.Name = "btnSearchNext"
+        Me.btnSearchNext.Size = New System.Drawing.Size(96, 28)
+        Me.btnSearchNext.Text = "Next"
+        Me.lblSearchAfter.Location = New System.Drawing.Point(150, 66)
+        Me.lblSearchAfter.Name = "lblSearchAfter"
+        Me.lblSearchAfter.Size = New System.Drawing.Size(240, 24)
+        Me.lblSearchAfter.Text = "Search after:"
+        Me.dtgSortBy.AllowUserToAddRows = False
+        Me.dtgSortBy.Columns.Add("colSortByKey", "Key")
+        Me.dtgSortBy.Columns.Add("colSortBy", "Sort by")
+        Me.dtgSortBy.Columns.Add("colSortByFound", "Found")
+        Me.dtgSortBy.Columns.Add("colSortByStatus", "Status")
+        Me.dtgSortBy.Columns.Add("colSortByChecked", "Checked")
+        Me.dtgSortBy.Location = New System.Drawing.Point(6, 156)
+        Me.dtgSortBy.Name = "dtgSortBy"
+        Me.dtgSortBy.RowHeadersVisible = False
+        Me.dtgSortBy.Size = New System.Drawing.Size(390, 180)
+        Me.tabProxyCheck.Controls.Add(Me.dtgProxies)
+        Me.tabProxyCheck.Name = "tabProxyCheck"
+        Me.tabProxyCheck.Text = "Check"
+        Me.dtgProxies.AllowUserToAddRows = False
+        Me.dtgProxies.Columns.Add("colProxy", "Proxy")
+        Me.dtgProxies.Columns.Add(strHTTP, strHTTP)
+        Me.dtgProxies.Columns.Add(strHTTPS, strHTTPS)
+        Me.dtgProxies.Columns.Add(strSOCKS4, strSOCKS4)
+        Me.dtgProxies.Columns.Add(strSOCKS5, strSOCKS5)
+        Me.dtgProxies.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dtgProxies.Name = "dtgProxies"
+        Me.dtgProxies.RowHeadersVisible = False
+        Me.tabMainDebug.Controls.Add(Me.tabDebug)
+        Me.tabMainDebug.Name = "tabMainDebug"
+        Me.tabMainDebug.Text = "Debug"
+        Me.tabDebug.Controls.Add(Me.tabProxiesInfo)
+        Me.tabDebug.Controls.Add(Me.tabSocketInfo)
+        Me.tabDebug.Controls.Add(Me.tabGeoStuff)
+        Me.tabDebug.Controls.Add(Me.tabRawAttributes)
+        Me.tabDebug.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabDebug.Name = "tabDebug"
+        Me.tabProxiesInfo.Controls.Add(Me.dtgProxiesInfo)
+        Me.tabProxiesInfo.Name = "tabProxiesInfo"
+        Me.tabProxiesInfo.Text = "Proxies"
+        Me.dtgProxiesInfo.AllowUserToAddRows = False
+        Me.dtgProxiesInfo.Columns.Add("colInfoName", "Name")
+        Me.dtgProxiesInfo.Columns.Add("colInfoValue", "Value")
+        Me.dtgProxiesInfo.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dtgProxiesInfo.Name = "dtgProxiesInfo"
+        Me.dtgProxiesInfo.RowHeadersVisible = False
+        Me.tabSocketInfo.Name = "tabSocketInfo"
+        Me.tabSocketInfo.Text = "Sockets"
+        Me.tabGeoStuff.Name = "tabGeoStuff"
+        Me.tabGeoStuff.Text = "Geo"
+        Me.tabRawAttributes.Name = "tabRawAttributes"
+        Me.tabRawAttributes.Text = "Raw"
+        '
+        'Tpagecon
+        '
+        Me.Tpagecon.Name = "Tpagecon"
+        Me.Tpagecon.Text = "Connections"
+        '
+        'tpageconfig
+        '
+        Me.tpageconfig.Controls.Add(Me.dtgConfProxies)
+        Me.tpageconfig.Controls.Add(Me.txtConfFile)
+        Me.tpageconfig.Controls.Add(Me.cmdbrwsConf)
+        Me.tpageconfig.Controls.Add(Me.cmdDeleteProxy)
+        Me.tpageconfig.Controls.Add(Me.lblProxyListFormat)
+        Me.tpageconfig.Name = "tpageconfig"
+        Me.tpageconfig.Text = "Proxy list"
+        Me.txtConfFile.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.txtConfFile.Location = New System.Drawing.Point(548, 3)
+        Me.txtConfFile.Name = "txtConfFile"
+        Me.txtConfFile.Size = New System.Drawing.Size(150, 21)
+        Me.cmdbrwsConf.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.cmdbrwsConf.Location = New System.Drawing.Point(548, 28)
+        Me.cmdbrwsConf.Name = "cmdbrwsConf"
+        Me.cmdbrwsConf.Size = New System.Drawing.Size(72, 26)
+        Me.cmdbrwsConf.Text = "Browse"
+        Me.cmdDeleteProxy.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.cmdDeleteProxy.Location = New System.Drawing.Point(626, 28)
+        Me.cmdDeleteProxy.Name = "cmdDeleteProxy"
+        Me.cmdDeleteProxy.Size = New System.Drawing.Size(72, 26)
+        Me.cmdDeleteProxy.Text = "Delete"
+        Me.lblProxyListFormat.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.lblProxyListFormat.Location = New System.Drawing.Point(548, 58)
+        Me.lblProxyListFormat.Name = "lblProxyListFormat"
+        Me.lblProxyListFormat.Size = New System.Drawing.Size(150, 44)
+        Me.lblProxyListFormat.Text = "One proxy a line: ip:port or ip:port:user:password"
+        '
+        'dtgConfProxies
+        '
+        Me.dtgConfProxies.AllowUserToAddRows = False
+        Me.dtgConfProxies.ColumnHeadersHeight = 20
+        Me.dtgConfProxies.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colIpAddress, Me.colPort, Me.colUsername, Me.colPassword, Me.colAnonymity, Me.colCountry, Me.colStatus, Me.colCheckTime, Me.colSpeed})
+        Me.dtgConfProxies.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.dtgConfProxies.Location = New System.Drawing.Point(3, 3)
+        Me.dtgConfProxies.Name = "dtgConfProxies"
+        Me.dtgConfProxies.ReadOnly = True
+        Me.dtgConfProxies.RowHeadersVisible = False
+        Me.dtgConfProxies.RowTemplate.Height = 18
+        Me.dtgConfProxies.Size = New System.Drawing.Size(540, 100)
+        Me.colIpAddress.HeaderText = "IP"
+        Me.colIpAddress.Name = "colIpAddress"
+        Me.colPort.HeaderText = "Port"
+        Me.colPort.Name = "colPort"
+        Me.colPort.Width = 45
+        Me.colUsername.HeaderText = "User"
+        Me.colUsername.Name = "colUsername"
+        Me.colUsername.Width = 60
+        Me.colPassword.HeaderText = "Password"
+        Me.colPassword.Name = "colPassword"
+        Me.colPassword.Width = 60
+        Me.colAnonymity.HeaderText = "Type"
+        Me.colAnonymity.Name = "colAnonymity"
+        Me.colAnonymity.Width = 60
+        Me.colCountry.HeaderText = "Country"
+        Me.colCountry.Name = "colCountry"
+        Me.colCountry.Width = 50
+        Me.colStatus.HeaderText = "Status"
+        Me.colStatus.Name = "colStatus"
+        Me.colCheckTime.HeaderText = "Checked"
+        Me.colCheckTime.Name = "colCheckTime"
+        Me.colCheckTime.Width = 55
+        Me.colSpeed.HeaderText = "Speed"
+        Me.colSpeed.Name = "colSpeed"
+        Me.colSpeed.Width = 45
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(834, 510)
+        Me.ClientSize = New System.Drawing.Size(1164, 910)
+        Me.Controls.Add(Me.mainSplitter)
+        Me.Controls.Add(Me.menuExportImport)
         Me.Controls.Add(Me.Button13)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
@@ -926,8 +1460,8 @@ Partial Class Form1
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents SSreadTXT As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents SSreadPrimaryProxy As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblStatusText As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblMode As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents dgLog As System.Windows.Forms.DataGridView
     Friend WithEvents dgsMasterID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dgsProxyServer As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -979,5 +1513,44 @@ Partial Class Form1
     Friend WithEvents dpPortNum As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dpDuration As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dpPool As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents menuExportImport As System.Windows.Forms.Panel
+    Friend WithEvents grpProxySource As System.Windows.Forms.GroupBox
+    Friend WithEvents mainSplitter As System.Windows.Forms.SplitContainer
+    Friend WithEvents tabMainTab As System.Windows.Forms.TabControl
+    Friend WithEvents tabInternetSource As System.Windows.Forms.TabPage
+    Friend WithEvents dgInternetSources As System.Windows.Forms.DataGridView
+    Friend WithEvents btnAddInternetSource As System.Windows.Forms.Button
+    Friend WithEvents btnRemoveInternetSource As System.Windows.Forms.Button
+    Friend WithEvents btnSaveInternetSources As System.Windows.Forms.Button
+    Friend WithEvents tabLocalSource As System.Windows.Forms.TabPage
+    Friend WithEvents dgLocalSources As System.Windows.Forms.DataGridView
+    Friend WithEvents tabCheckProxysource As System.Windows.Forms.TabPage
+    Friend WithEvents tabSubTab As System.Windows.Forms.TabControl
+    Friend WithEvents tabPageExtended As System.Windows.Forms.TabPage
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents chkinsecure As System.Windows.Forms.CheckBox
+    Friend WithEvents dgvShowNewIP As System.Windows.Forms.DataGridView
+    Friend WithEvents lbsTotalFoundProxy As System.Windows.Forms.Label
+    Friend WithEvents tabProxyFind As System.Windows.Forms.TabPage
+    Friend WithEvents chkHttp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHttpsConnect As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHttpsSSL As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSOCKS4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSOCKS4A As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSOCKS5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSearchAfterHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSearchNext As System.Windows.Forms.Button
+    Friend WithEvents lblSearchAfter As System.Windows.Forms.Label
+    Friend WithEvents dtgSortBy As System.Windows.Forms.DataGridView
+    Friend WithEvents tabProxyCheck As System.Windows.Forms.TabPage
+    Friend WithEvents dtgProxies As System.Windows.Forms.DataGridView
+    Friend WithEvents tabMainDebug As System.Windows.Forms.TabPage
+    Friend WithEvents tabDebug As System.Windows.Forms.TabControl
+    Friend WithEvents tabProxiesInfo As System.Windows.Forms.TabPage
+    Friend WithEvents dtgProxiesInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents tabSocketInfo As System.Windows.Forms.TabPage
+    Friend WithEvents tabGeoStuff As System.Windows.Forms.TabPage
+    Friend WithEvents tabRawAttributes As System.Windows.Forms.TabPage
+    Friend WithEvents Tpagecon As System.Windows.Forms.TabPage
 
 End Class

@@ -11,57 +11,57 @@ Partial Public Class Form1
     ''' WithEvents lets event handlers be bound to these fields with Handles clauses. Rebinding a
     ''' field to a new control moves those handlers to the new control.
     ''' </summary>
-    Friend WithEvents sfdMain As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents cmdReset As System.Windows.Forms.Button
-    Friend WithEvents cmdOptions As System.Windows.Forms.Button
-    Friend WithEvents dgvProxyPage As System.Windows.Forms.DataGridView
-    Friend WithEvents dgvProxyList As System.Windows.Forms.DataGridView
-    Friend WithEvents cmdStart As System.Windows.Forms.Button
-    Friend WithEvents cmdLicense As System.Windows.Forms.Button
+    Friend WithEvents dlgSaveProxyFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnOption As System.Windows.Forms.Button
+    Friend WithEvents dgvShowClient As System.Windows.Forms.DataGridView
+    Friend WithEvents dtgConfProxies As System.Windows.Forms.DataGridView
+    Friend WithEvents btnFinder As System.Windows.Forms.Button
+    Friend WithEvents cmdaddlicense As System.Windows.Forms.Button
     Friend WithEvents stsMain As System.Windows.Forms.StatusStrip
     Friend WithEvents slbMain As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents slbMode As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents dgvSysParam As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvShowStatus As System.Windows.Forms.DataGridView
     Friend WithEvents colSysParamName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colSysParamValue As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents tabMain As System.Windows.Forms.TabControl
     Friend WithEvents tpgScraper As System.Windows.Forms.TabPage
-    Friend WithEvents tpgChecker As System.Windows.Forms.TabPage
+    Friend WithEvents tpageconfig As System.Windows.Forms.TabPage
     Friend WithEvents tpgScheduler As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmdHelp As System.Windows.Forms.Button
+    Friend WithEvents cmdHomepage As System.Windows.Forms.Button
     Friend WithEvents tpgExport As System.Windows.Forms.TabPage
     Friend WithEvents gpExportProxySpeed As System.Windows.Forms.GroupBox
-    Friend WithEvents chkExportFast As System.Windows.Forms.CheckBox
-    Friend WithEvents chkExportMedium As System.Windows.Forms.CheckBox
-    Friend WithEvents chkExportSlow As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxySpeedFast As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxySpeedMedium As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxySpeedSlow As System.Windows.Forms.CheckBox
     Friend WithEvents gpExportProxyType As System.Windows.Forms.GroupBox
-    Friend WithEvents chkExportElite As System.Windows.Forms.CheckBox
-    Friend WithEvents chkExportAnonymous As System.Windows.Forms.CheckBox
-    Friend WithEvents chkExportTransparent As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxyLevelElite As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxyLevelAnonymous As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbProxyLevelTransparent As System.Windows.Forms.CheckBox
     Friend WithEvents tabExport As System.Windows.Forms.TabControl
     Friend WithEvents tpgExportFile As System.Windows.Forms.TabPage
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents cmdExportFilePath As System.Windows.Forms.Button
-    Friend WithEvents txtExportFilePath As System.Windows.Forms.TextBox
+    Friend WithEvents btnSelectOutputFile As System.Windows.Forms.Button
+    Friend WithEvents txtFileName As System.Windows.Forms.TextBox
     Friend WithEvents cmdExportFilePathSave As System.Windows.Forms.Button
     Friend WithEvents tpgExportEmail As System.Windows.Forms.TabPage
     Friend WithEvents tpgExportFTP As System.Windows.Forms.TabPage
     Friend WithEvents tpgExportWinSysProxy As System.Windows.Forms.TabPage
-    Friend WithEvents cmdExportFilePathView As System.Windows.Forms.Button
+    Friend WithEvents btnLoadProxiesFromFile As System.Windows.Forms.Button
     Friend WithEvents tpgClipboard As System.Windows.Forms.TabPage
-    Friend WithEvents cmdExportClipboardCopy As System.Windows.Forms.Button
-    Friend WithEvents lblExportFileLiteModeMsg As System.Windows.Forms.Label
-    Friend WithEvents chkExportFileShuffle As System.Windows.Forms.CheckBox
+    Friend WithEvents btnProxiesAlive2Clipboard As System.Windows.Forms.Button
+    Friend WithEvents lblLimitInfo As System.Windows.Forms.Label
+    Friend WithEvents rdbSortingRandom As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents cmdUpdatePathToHost As System.Windows.Forms.Button
+    Friend WithEvents btnProxies3NewerSelectedFile As System.Windows.Forms.Button
     Friend WithEvents lblExportProxyType As System.Windows.Forms.Label
     Friend WithEvents lblExportProxySpeed As System.Windows.Forms.Label
-    Friend WithEvents cmdCheckerFilePath As System.Windows.Forms.Button
-    Friend WithEvents txtCheckerFilePath As System.Windows.Forms.TextBox
+    Friend WithEvents cmdbrwsConf As System.Windows.Forms.Button
+    Friend WithEvents txtConfFile As System.Windows.Forms.TextBox
     Friend WithEvents lblProxyListFormat As System.Windows.Forms.Label
     Friend WithEvents ofdMain As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents cmdCheckerFileClear As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteProxy As System.Windows.Forms.Button
     Friend WithEvents colDomain As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colUrlProxySource As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colChildPageCount As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -96,9 +96,9 @@ Partial Public Class Form1
     Private proxyLines As String()
     Private exportFilePath As String
     Private checkerFilePath As String
-    Private proxyPages As Core.ProxyPage()
-    Private currentProxyPage As Core.ProxyPage
-    Private proxyChecker As Core.ProxyChecker
+    Private proxyPages As ClientInfo()
+    Private currentProxyPage As ClientInfo
+    Private proxyChecker As Checker
     Private optionsForm As frmOptions
     Private licenseForm As frmLicense
 
@@ -108,6 +108,26 @@ Partial Public Class Form1
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        ' The handlers of the program's own buttons, boxes and lists.
+        AddHandler btnFinder.Click, AddressOf DoBtnFinderClick
+        AddHandler btnOption.Click, AddressOf DoBtnOptionClick
+        AddHandler btnClear.Click, AddressOf StopCheckProxy
+        AddHandler btnSelectOutputFile.Click, AddressOf Do_Btn_Selet_Output_File_Clic
+        AddHandler btnLoadProxiesFromFile.Click, AddressOf Do_btnLoadProxiesFromFile_Click
+        AddHandler btnProxiesAlive2Clipboard.Click, AddressOf Do_btnProxiesAlive2Clipboard_Click
+        AddHandler btnProxies3NewerSelectedFile.Click, AddressOf Do_btnProxies3NewerSelectedFile_Click
+        AddHandler rdbProxyLevelTransparent.CheckedChanged, AddressOf Do_txtOnlyElite_CheckedChanged
+        AddHandler rdbProxyLevelAnonymous.CheckedChanged, AddressOf Do_txtOnlyAnonymous_CheckedChanged
+        AddHandler rdbProxyLevelElite.CheckedChanged, AddressOf Do_txtOnlyTransparent_CheckedChanged
+        AddHandler rdbProxySpeedSlow.CheckedChanged, AddressOf Do_rbOnlySpeedSlow_CheckedChanged
+        AddHandler rdbProxySpeedMedium.CheckedChanged, AddressOf Do_rbOnlySpeedMedium_CheckedChanged
+        AddHandler rdbProxySpeedFast.CheckedChanged, AddressOf Do_rbOnlySpeedFast_CheckedChanged
+        AddHandler cmdHomepage.Click, AddressOf cmdHomepage_Click
+        AddHandler chkinsecure.CheckedChanged, AddressOf chkinsecure_CheckedChanged
+        AddHandler cmdbrwsConf.Click, AddressOf cmdbrwsConf_Click
+        AddHandler TabControl1.Selected, AddressOf TabControl1_Selecting
+        AddHandler cmdaddlicense.Click, AddressOf cmdaddlicense_Click
+        AddHandler cmdDeleteProxy.Click, AddressOf cmdDeleteProxy_Click
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -58,6 +58,27 @@ Partial Class frmOptions
         Me.cboWorkerConnectionTimeout = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.txtFast = New System.Windows.Forms.TextBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.txtMedium = New System.Windows.Forms.TextBox()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.txtSlow = New System.Windows.Forms.TextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.txtTimeOutConnect = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.txtTimeOutReadWrite = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.txtTimeOutSearchUrl = New System.Windows.Forms.TextBox()
+        Me.cbCheckAnonimity = New System.Windows.Forms.CheckBox()
+        Me.cbCheckServer = New System.Windows.Forms.CheckBox()
+        Me.cbUseRedirect = New System.Windows.Forms.CheckBox()
+        Me.cbCheckCountryCode = New System.Windows.Forms.CheckBox()
+        Me.rdbReadUrlOnce = New System.Windows.Forms.RadioButton()
+        Me.rdbReadUrlLoops = New System.Windows.Forms.RadioButton()
+        Me.txtNrLoopsActualPath = New System.Windows.Forms.TextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.cmdDefaultProxySourceUrls = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -77,6 +98,7 @@ Partial Class frmOptions
         '
         Me.tabMain.Controls.Add(Me.TabPage2)
         Me.tabMain.Controls.Add(Me.TabPage1)
+        Me.tabMain.Controls.Add(Me.TabPage3)
         Me.tabMain.Dock = System.Windows.Forms.DockStyle.Top
         Me.tabMain.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tabMain.ItemSize = New System.Drawing.Size(90, 30)
@@ -428,6 +450,108 @@ Partial Class frmOptions
         Me.Label2.TabIndex = 0
         Me.Label2.Text = "Connection Timeout"
         '
+        'TabPage3
+        '
+        Me.TabPage3.Controls.Add(Me.Label11)
+        Me.TabPage3.Controls.Add(Me.txtFast)
+        Me.TabPage3.Controls.Add(Me.Label12)
+        Me.TabPage3.Controls.Add(Me.txtMedium)
+        Me.TabPage3.Controls.Add(Me.Label13)
+        Me.TabPage3.Controls.Add(Me.txtSlow)
+        Me.TabPage3.Controls.Add(Me.Label14)
+        Me.TabPage3.Controls.Add(Me.txtTimeOutConnect)
+        Me.TabPage3.Controls.Add(Me.Label15)
+        Me.TabPage3.Controls.Add(Me.txtTimeOutReadWrite)
+        Me.TabPage3.Controls.Add(Me.Label16)
+        Me.TabPage3.Controls.Add(Me.txtTimeOutSearchUrl)
+        Me.TabPage3.Controls.Add(Me.cbCheckAnonimity)
+        Me.TabPage3.Controls.Add(Me.cbCheckServer)
+        Me.TabPage3.Controls.Add(Me.cbUseRedirect)
+        Me.TabPage3.Controls.Add(Me.cbCheckCountryCode)
+        Me.TabPage3.Controls.Add(Me.rdbReadUrlOnce)
+        Me.TabPage3.Controls.Add(Me.rdbReadUrlLoops)
+        Me.TabPage3.Controls.Add(Me.txtNrLoopsActualPath)
+        Me.TabPage3.Controls.Add(Me.Label17)
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage3.Size = New System.Drawing.Size(750, 413)
+        Me.TabPage3.Text = "Checker"
+        Me.TabPage3.UseVisualStyleBackColor = True
+        Me.Label11.Location = New System.Drawing.Point(15, 21)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(230, 24)
+        Me.Label11.Text = "Fast up to (ms)"
+        Me.txtFast.Location = New System.Drawing.Point(250, 18)
+        Me.txtFast.Name = "txtFast"
+        Me.txtFast.Size = New System.Drawing.Size(100, 26)
+        Me.Label12.Location = New System.Drawing.Point(15, 61)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(230, 24)
+        Me.Label12.Text = "Medium up to (ms)"
+        Me.txtMedium.Location = New System.Drawing.Point(250, 58)
+        Me.txtMedium.Name = "txtMedium"
+        Me.txtMedium.Size = New System.Drawing.Size(100, 26)
+        Me.Label13.Location = New System.Drawing.Point(15, 101)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(230, 24)
+        Me.Label13.Text = "Slow up to (ms)"
+        Me.txtSlow.Location = New System.Drawing.Point(250, 98)
+        Me.txtSlow.Name = "txtSlow"
+        Me.txtSlow.Size = New System.Drawing.Size(100, 26)
+        Me.Label14.Location = New System.Drawing.Point(15, 141)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(230, 24)
+        Me.Label14.Text = "Connect time-out (ms)"
+        Me.txtTimeOutConnect.Location = New System.Drawing.Point(250, 138)
+        Me.txtTimeOutConnect.Name = "txtTimeOutConnect"
+        Me.txtTimeOutConnect.Size = New System.Drawing.Size(100, 26)
+        Me.Label15.Location = New System.Drawing.Point(15, 181)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(230, 24)
+        Me.Label15.Text = "Read/write time-out (ms)"
+        Me.txtTimeOutReadWrite.Location = New System.Drawing.Point(250, 178)
+        Me.txtTimeOutReadWrite.Name = "txtTimeOutReadWrite"
+        Me.txtTimeOutReadWrite.Size = New System.Drawing.Size(100, 26)
+        Me.Label16.Location = New System.Drawing.Point(15, 221)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(230, 24)
+        Me.Label16.Text = "Search page time-out (ms)"
+        Me.txtTimeOutSearchUrl.Location = New System.Drawing.Point(250, 218)
+        Me.txtTimeOutSearchUrl.Name = "txtTimeOutSearchUrl"
+        Me.txtTimeOutSearchUrl.Size = New System.Drawing.Size(100, 26)
+        Me.cbCheckAnonimity.Location = New System.Drawing.Point(420, 18)
+        Me.cbCheckAnonimity.Name = "cbCheckAnonimity"
+        Me.cbCheckAnonimity.Size = New System.Drawing.Size(300, 26)
+        Me.cbCheckAnonimity.Text = "Check anonymity"
+        Me.cbCheckServer.Location = New System.Drawing.Point(420, 58)
+        Me.cbCheckServer.Name = "cbCheckServer"
+        Me.cbCheckServer.Size = New System.Drawing.Size(300, 26)
+        Me.cbCheckServer.Text = "Check the server"
+        Me.cbUseRedirect.Location = New System.Drawing.Point(420, 98)
+        Me.cbUseRedirect.Name = "cbUseRedirect"
+        Me.cbUseRedirect.Size = New System.Drawing.Size(300, 26)
+        Me.cbUseRedirect.Text = "Follow redirects"
+        Me.cbCheckCountryCode.Location = New System.Drawing.Point(420, 138)
+        Me.cbCheckCountryCode.Name = "cbCheckCountryCode"
+        Me.cbCheckCountryCode.Size = New System.Drawing.Size(300, 26)
+        Me.cbCheckCountryCode.Text = "Check the country code"
+        Me.rdbReadUrlOnce.Location = New System.Drawing.Point(15, 258)
+        Me.rdbReadUrlOnce.Name = "rdbReadUrlOnce"
+        Me.rdbReadUrlOnce.Size = New System.Drawing.Size(230, 26)
+        Me.rdbReadUrlOnce.Text = "Read each address once"
+        Me.rdbReadUrlLoops.Location = New System.Drawing.Point(15, 294)
+        Me.rdbReadUrlLoops.Name = "rdbReadUrlLoops"
+        Me.rdbReadUrlLoops.Size = New System.Drawing.Size(180, 26)
+        Me.rdbReadUrlLoops.Text = "Read each address"
+        Me.txtNrLoopsActualPath.Location = New System.Drawing.Point(200, 294)
+        Me.txtNrLoopsActualPath.Name = "txtNrLoopsActualPath"
+        Me.txtNrLoopsActualPath.Size = New System.Drawing.Size(60, 26)
+        Me.txtNrLoopsActualPath.Text = "1"
+        Me.Label17.Location = New System.Drawing.Point(265, 297)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(80, 24)
+        Me.Label17.Text = "times"
+        '
         'TabPage1
         '
         Me.TabPage1.Controls.Add(Me.GroupBox1)
@@ -571,4 +695,25 @@ Partial Class frmOptions
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents lstProxyBypass As System.Windows.Forms.ListBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtFast As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtMedium As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtSlow As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtTimeOutConnect As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtTimeOutReadWrite As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtTimeOutSearchUrl As System.Windows.Forms.TextBox
+    Friend WithEvents cbCheckAnonimity As System.Windows.Forms.CheckBox
+    Friend WithEvents cbCheckServer As System.Windows.Forms.CheckBox
+    Friend WithEvents cbUseRedirect As System.Windows.Forms.CheckBox
+    Friend WithEvents cbCheckCountryCode As System.Windows.Forms.CheckBox
+    Friend WithEvents rdbReadUrlOnce As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbReadUrlLoops As System.Windows.Forms.RadioButton
+    Friend WithEvents txtNrLoopsActualPath As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
 End Class

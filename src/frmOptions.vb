@@ -152,6 +152,21 @@ Public Class frmOptions
             Me.optProxyCount.Checked = True
             Me.txtProxyCount.Text = g_iProxyCount
         End If
+
+        ' The checker page shows the saved values that the main form reads back on Save.
+        Me.txtFast.Text = intSetFast
+        Me.txtMedium.Text = intSetMedium
+        Me.txtSlow.Text = intSetSlow
+        Me.txtTimeOutConnect.Text = intSetTimeOutUrl
+        Me.txtTimeOutReadWrite.Text = intSetTimeOutRespons
+        Me.txtTimeOutSearchUrl.Text = intSetTimeOutSearchUrl
+        Me.rdbReadUrlOnce.Checked = (intSetNrLoopsActualPath = -1)
+        Me.rdbReadUrlLoops.Checked = (intSetNrLoopsActualPath <> -1)
+        If intSetNrLoopsActualPath <> -1 Then Me.txtNrLoopsActualPath.Text = intSetNrLoopsActualPath
+        Me.cbCheckAnonimity.Checked = m_bSettings_OK
+        Me.cbCheckServer.Checked = bSettingsCheckServer
+        Me.cbUseRedirect.Checked = bSettingsCheckUseRedirect
+        Me.cbCheckCountryCode.Checked = bSettingsCheckCountryCode
         ' This is reset after loading, so closing by any route other than Save reports no change.
         m_bOkay = False
 
