@@ -1183,6 +1183,7 @@ Partial Class Form1
         'dgvShowClient
         '
         Me.dgvShowClient.AllowUserToAddRows = False
+        Me.dgvShowClient.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.dgvShowClient.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDomain, Me.colUrlProxySource, Me.colChildPageCount, Me.colProxySourceStatus, Me.colProxyCount})
         Me.dgvShowClient.Location = New System.Drawing.Point(3, 3)
         Me.dgvShowClient.Name = "dgvShowClient"
@@ -1203,6 +1204,7 @@ Partial Class Form1
         'dgvShowNewIP
         '
         Me.dgvShowNewIP.AllowUserToAddRows = False
+        Me.dgvShowNewIP.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.dgvShowNewIP.Columns.Add("colNewIP", "IP")
         Me.dgvShowNewIP.Columns.Add("colNewPort", "Port")
         Me.dgvShowNewIP.Columns.Add("colNewHost", "Host")

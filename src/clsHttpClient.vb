@@ -32,7 +32,7 @@ Public Class clsHttpClient
             If CanRemoveTrust Then oReq.ServerCertificateValidationCallback = Function(s, c, ch, e) True
             If sProxy <> String.Empty Then
                 Dim sParts As String() = sProxy.Split(":"c)
-                oReq.Proxy = New WebProxy(sParts(0), CInt(sParts(1)))
+                oReq.Proxy = New clsCheckedProxy(New Uri("http://" & sParts(0) & ":" & sParts(1) & "/"))
             End If
             If bPost Then
                 Dim abytPost As Byte() = oEncoding.GetBytes(sPostData)
@@ -72,6 +72,29 @@ Public Class clsHttpClient
             If oResp IsNot Nothing Then oResp.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The proxy under check. Unlike WebProxy it is never bypassed, not even for a loopback
+    ''' address: every check must pass through it.
+    ''' </summary>
+    Private Class clsCheckedProxy
+        Implements IWebProxy
+        Private ReadOnly m_oProxy As Uri
+
+        Public Sub New(ByVal oProxy As Uri)
+            m_oProxy = oProxy
+        End Sub
+
+        Public Property Credentials As ICredentials Implements IWebProxy.Credentials
+
+        Public Function GetProxy(ByVal oDestination As Uri) As Uri Implements IWebProxy.GetProxy
+            Return m_oProxy
+        End Function
+
+        Public Function IsBypassed(ByVal oHost As Uri) As Boolean Implements IWebProxy.IsBypassed
+            Return False
+        End Function
+    End Class
 
 End Class
 

@@ -65,7 +65,7 @@ Public Module modGlobals
     Public Const strAttrib_TestFinish01 As String = "The proxies are saved in "
     Public Const strAttrib_TestFinish02 As String = "."
     Public Const strAttrib_TestFailed01 As String = "The proxies could not be saved in "
-    Public Const strAttrib_OpenProxiesFile As String = "xdg-open "
+    Public Const strAttrib_OpenProxiesFile As String = "xmessage -file "
     Public Const strAttrib_AllAliveInTextFile As String = "The alive proxies are on the clipboard."
     Public Const strAttrib_ErrAliveInTextFile As String = "The alive proxies could not be put on the clipboard."
     Public Const strAttrib_SelPathFile As String = "The trial time is over. Between "
