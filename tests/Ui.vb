@@ -1,0 +1,162 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts BrisaLor as its start-up does, on a UI thread of its own, with the stand-ins on loopback,
+''' and reaches into the form and the program's globals.
+''' </summary>
+Public Module Ui
+    Public Const Port As Integer = 28080
+    Public ReadOnly Dir As String = Application.StartupPath
+    Private ReadOnly AnyMember As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private m_oStubs As BrisaLorStubs.StubServers
+
+    Public ReadOnly Property Stubs As BrisaLorStubs.StubServers
+        Get
+            If m_oStubs Is Nothing Then
+                m_oStubs = New BrisaLorStubs.StubServers(Port)
+                m_oStubs.Start()
+            End If
+            Return m_oStubs
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The shipped settings and sources, pointed at the test stand-ins; no trial or licence record.
+    ''' </summary>
+    Public Sub FreshFiles()
+        Dim sSrc As String = Path.Combine(Dir, "..", "..", "..", "..", "src")
+        For Each sName As String In New String() {"BrisaLor.ini", "ProxySources.txt"}
+            File.WriteAllText(Path.Combine(Dir, sName), File.ReadAllText(Path.Combine(sSrc, sName)).Replace(":18080", ":" & Port))
+        Next
+        For Each sName As String In New String() {"BrisaLor.idx", "PeriodicLicense.dat", "AutoPilot.txt"}
+            File.Delete(Path.Combine(Dir, sName))
+        Next
+        Stubs.Web.CountryServiceUp = True
+    End Sub
+
+    ''' <summary>
+    ''' Creates the main form through My.MyApplication and runs it until it has been shown.
+    ''' </summary>
+    Public Function StartApp(Optional ByVal bFreshFiles As Boolean = True) As Form
+        If bFreshFiles Then FreshFiles()
+        Dim oForm As Form = Nothing
+        Dim evtShown As New ManualResetEvent(False)
+        Dim th As New Thread(Sub()
+                                 Dim tApp As Type = GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.My.MyApplication")
+                                 Dim oApp As Object = Activator.CreateInstance(tApp, True)
+                                 tApp.GetMethod("OnCreateMainForm", AnyMember).Invoke(oApp, Nothing)
+                                 oForm = CType(tApp.GetProperty("MainForm", AnyMember).GetValue(oApp), Form)
+                                 AddHandler oForm.Shown, Sub() evtShown.Set()
+                                 Application.Run(oForm)
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        Assert.True(evtShown.WaitOne(60000), "the main window was not shown")
+        Return oForm
+    End Function
+
+    ''' <summary>
+    ''' Closes the form, answering Yes to the question.
+    ''' </summary>
+    Public Sub CloseApp(ByVal oForm As Form)
+        oForm.BeginInvoke(New Action(AddressOf oForm.Close))
+        Answer("Yes")
+        WaitFor(Function() Not oForm.Visible OrElse oForm.IsDisposed, 10000)
+    End Sub
+
+    Public Function OnUi(Of T)(ByVal oControl As Control, ByVal f As Func(Of T)) As T
+        Return CType(oControl.Invoke(f), T)
+    End Function
+
+    Public Sub OnUi(ByVal oControl As Control, ByVal a As Action)
+        oControl.Invoke(a)
+    End Sub
+
+    Public Function Member(ByVal o As Object, ByVal sName As String) As Object
+        Dim t As Type = If(TypeOf o Is Type, CType(o, Type), o.GetType())
+        Dim oTarget As Object = If(TypeOf o Is Type, Nothing, o)
+        Dim fi As FieldInfo = t.GetField(sName, AnyMember)
+        If fi IsNot Nothing Then Return fi.GetValue(oTarget)
+        Return t.GetProperty(sName, AnyMember).GetValue(oTarget)
+    End Function
+
+    Public Sub SetMember(ByVal o As Object, ByVal sName As String, ByVal oValue As Object)
+        Dim t As Type = If(TypeOf o Is Type, CType(o, Type), o.GetType())
+        Dim oTarget As Object = If(TypeOf o Is Type, Nothing, o)
+        Dim fi As FieldInfo = t.GetField(sName, AnyMember)
+        If fi IsNot Nothing Then
+            fi.SetValue(oTarget, oValue)
+        Else
+            t.GetProperty(sName, AnyMember).SetValue(oTarget, oValue)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Calls a private method of the form (or of a type) on the calling thread.
+    ''' </summary>
+    Public Function CallMember(ByVal o As Object, ByVal sName As String, ParamArray args As Object()) As Object
+        Dim t As Type = If(TypeOf o Is Type, CType(o, Type), o.GetType())
+        Dim mi As MethodInfo = t.GetMethods(AnyMember).First(Function(m) m.Name = sName AndAlso m.GetParameters().Length = args.Length)
+        Return mi.Invoke(If(TypeOf o Is Type, Nothing, o), args)
+    End Function
+
+    Public Function Ctl(ByVal oForm As Form, ByVal sName As String) As Control
+        Return CType(Member(oForm, sName), Control)
+    End Function
+
+    Public Sub Click(ByVal oForm As Form, ByVal sButton As String)
+        Dim oButton As Button = CType(Ctl(oForm, sButton), Button)
+        oForm.BeginInvoke(New Action(AddressOf oButton.PerformClick))
+    End Sub
+
+    Public Function WaitFor(ByVal f As Func(Of Boolean), ByVal iMs As Integer) As Boolean
+        Dim sw As Stopwatch = Stopwatch.StartNew()
+        While sw.ElapsedMilliseconds < iMs
+            If f() Then Return True
+            Thread.Sleep(100)
+        End While
+        Return f()
+    End Function
+
+    Public Function OpenForm(ByVal sTypeName As String) As Form
+        Dim aForms As Form() = New Form() {}
+        Try
+            aForms = Application.OpenForms.Cast(Of Form)().ToArray()
+        Catch ex As InvalidOperationException
+        End Try
+        Return aForms.FirstOrDefault(Function(f) f.GetType().Name = sTypeName AndAlso f.Visible)
+    End Function
+
+    ''' <summary>
+    ''' Waits for a message box, presses the button with the given text and returns the box's text
+    ''' (Nothing when none came).
+    ''' </summary>
+    Public Function Answer(ByVal sButton As String, Optional ByVal iWaitMs As Integer = 20000) As String
+        Dim oBox As Form = Nothing
+        If Not WaitFor(Function()
+                           oBox = OpenForm("MessageBoxForm")
+                           Return oBox IsNot Nothing
+                       End Function, iWaitMs) Then Return Nothing
+        Dim sText As String = CStr(Member(oBox, "msgbox_text"))
+        oBox.Invoke(New Action(Sub()
+                                   For Each oButton As Control In oBox.Controls
+                                       If oButton.Text = sButton Then CType(oButton, Button).PerformClick()
+                                   Next
+                               End Sub))
+        WaitFor(Function() Not oBox.Visible, 5000)
+        Return sText
+    End Function
+
+    ''' <summary>
+    ''' The program's module of globals.
+    ''' </summary>
+    Public ReadOnly Property Globals As Type
+        Get
+            Return GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.modGlobals")
+        End Get
+    End Property
+End Module
