@@ -42,6 +42,7 @@ Public Module Ui
     ''' </summary>
     Public Function StartApp(Optional ByVal bFreshFiles As Boolean = True) As Form
         If bFreshFiles Then FreshFiles()
+        BrisaLor.eState = BrisaLor.STATE.Stop
         Dim oForm As Form = Nothing
         Dim evtShown As New ManualResetEvent(False)
         Dim th As New Thread(Sub()

@@ -1,0 +1,19 @@
+Imports BrisaLor
+
+Public Class CountryTests
+    <Fact>
+    Public Sub CountryComesFromTheServiceAndTheProgramIsReady()
+        sActualCountry = String.Empty
+        Dim oForm As Form = StartApp()
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = "Ready", 20000))
+        Assert.Equal("Country: localnet", OnUi(oForm, Function() Ctl(oForm, "Label1").Text))
+        Assert.True(OnUi(oForm, Function() Ctl(oForm, "btnFinder").Enabled))
+
+        ' When the country service fails, the next source, an address page, is read.
+        Stubs.Web.CountryServiceUp = False
+        sActualCountry = String.Empty
+        CallMember(oForm, "Do_Proxies_Check_Urls_Http")
+        Assert.Equal("Localnet", sActualCountry)
+        CloseApp(oForm)
+    End Sub
+End Class

@@ -1,0 +1,94 @@
+Imports BrisaLor
+
+Public Class SearchTests
+    Private Shared Function StartReady() As Form
+        Dim oForm As Form = StartApp()
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = LNG.ststReady, 20000))
+        Return oForm
+    End Function
+
+    Private Shared Function TypeOf_(ByVal sIP As String) As ProxyAnonymity
+        SyncLock lockListProxy
+            Return lstProxy.Values.First(Function(p) p.strIP = sIP).typAnonymity
+        End SyncLock
+    End Function
+
+    <Fact>
+    Public Sub InternetSearchFindsTheStandInProxiesAndClassifiesEach()
+        Dim oForm As Form = StartReady()
+        Click(oForm, "btnFinder")
+        ' Pause holds the crawl and the checks; Continue lets them go on.
+        Assert.True(WaitFor(Function() ListNewProxy.Count >= 1, 30000))
+        Click(oForm, "btnFinder")
+        Assert.True(WaitFor(Function() CurrentModeUse = ModeUse.PAUSE, 5000))
+        Assert.Equal(ClientStateEnum.StoppingSearch, typClientState)
+        Dim iFound As Integer = ListNewProxy.Count
+        Threading.Thread.Sleep(6000)
+        Assert.Equal(iFound, ListNewProxy.Count)
+        Assert.Equal(LNG.btnContinue, OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text))
+        Click(oForm, "btnFinder")
+        Assert.Equal(strTerminatedAllChecks, Answer("OK", 90000))
+        Assert.True(WaitFor(Function() eState = STATE.Stop, 5000))
+        Assert.Equal(4, ListNewProxy.Count)
+        Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))
+        Assert.Equal(ProxyAnonymity.Anonymous, TypeOf_("127.0.0.3"))
+        Assert.Equal(ProxyAnonymity.Elite, TypeOf_("127.0.0.4"))
+        Assert.Equal(ProxyAnonymity.Dead, TypeOf_("127.0.0.5"))
+        Assert.Equal(3, dicAlreadyChecked.Count)
+        Assert.Equal(PROXY_SPEED.Fast, dicAlreadyChecked("127.0.0.2:" & (Port + 1)).eSpeed)
+        Assert.Equal(PROXY_SPEED.Medium, dicAlreadyChecked("127.0.0.3:" & (Port + 2)).eSpeed)
+        Assert.Equal(PROXY_SPEED.Slow, dicAlreadyChecked("127.0.0.4:" & (Port + 3)).eSpeed)
+        Assert.Equal("Elite", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgvShowNewIP"), DataGridView).Rows(2).Cells(4).Value)))
+
+        ' Clear stops and empties the lists and grids.
+        Click(oForm, "btnClear")
+        Assert.Equal("Bạn muốn dừng chương trình?", Answer("Yes"))
+        Assert.True(WaitFor(Function() ListNewProxy.Count = 0 And lstProxy.Count = 0 And dicAlreadyChecked.Count = 0, 5000))
+        Assert.Equal(0, OnUi(oForm, Function() CType(Ctl(oForm, "dgvShowNewIP"), DataGridView).Rows.Count))
+        Assert.Equal(0, OnUi(oForm, Function() CType(Ctl(oForm, "dgvShowClient"), DataGridView).Rows.Count))
+        Assert.True(OnUi(oForm, Function() Ctl(oForm, "btnFinder").Enabled))
+        CloseApp(oForm)
+    End Sub
+
+    <Fact>
+    Public Sub LocalSearchChecksTheLocalFilesAndRefusesWithoutThem()
+        Dim oForm As Form = StartReady()
+        Dim oGrid As DataGridView = CType(Ctl(oForm, "dgLocalSources"), DataGridView)
+        OnUi(oForm, Sub() CType(Ctl(oForm, "tabMainTab"), TabControl).SelectedIndex = 1)
+        m_bSettings_OK = False
+        Click(oForm, "btnFinder")
+        Assert.Equal(LNG.msgSefSet, Answer("OK"))
+        m_bSettings_OK = True
+        Dim sFile As String = Path.Combine(Dir, "LocalProxies.txt")
+        File.WriteAllLines(sFile, New String() {"127.0.0.2:" & (Port + 1), "127.0.0.4 " & (Port + 3)})
+        Click(oForm, "btnFinder")
+        Assert.Equal(strTerminatedAllChecks, Answer("OK", 60000))
+        Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))
+        Assert.Equal(ProxyAnonymity.Elite, TypeOf_("127.0.0.4"))
+        OnUi(oForm, Sub() oGrid.Rows.Clear())
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text) = LNG.btnStart, 5000))
+        OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
+        Click(oForm, "btnFinder")
+        Assert.Equal(LNG.msgSefLocalSources, Answer("OK"))
+        CloseApp(oForm)
+    End Sub
+
+    <Fact>
+    Public Sub SpeedClassComesFromTheThresholds()
+        Dim oForm As Form = StartReady()
+        intSetFast = 1000
+        intSetMedium = 3000
+        intSetSlow = 5000
+        dicAlreadyChecked.Clear()
+        For Each iTime As Integer In New Integer() {1000, 1001, 3000, 3001, 5000, 5001}
+            Dim oProxy As New clsProxy With {.strIP = "10.0.0.1", .strPort = CStr(iTime), .intResponseTime = iTime, .typAnonymity = ProxyAnonymity.Elite}
+            CallMember(oForm, "UpdateProxyRow", oProxy)
+        Next
+        Dim oDead As New clsProxy With {.strIP = "10.0.0.2", .strPort = "1", .intResponseTime = 10, .typAnonymity = ProxyAnonymity.Dead}
+        CallMember(oForm, "UpdateProxyRow", oDead)
+        Assert.Equal(New String() {"Fast", "Medium", "Medium", "Slow", "Slow"},
+                     dicAlreadyChecked.Values.Select(Function(p) p.eSpeed.ToString()).ToArray())
+        dicAlreadyChecked.Clear()
+        CloseApp(oForm)
+    End Sub
+End Class

@@ -1,0 +1,67 @@
+Imports BrisaLor
+
+Public Class SettingsTests
+    <Fact>
+    Public Sub StartListsTheSourcesAndShowsALimitedTitle()
+        Dim oForm As Form = StartApp()
+        Assert.Equal(2, OnUi(oForm, Function() CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows.Count))
+        Assert.Equal("LocalProxies.txt", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgLocalSources"), DataGridView).Rows(0).Cells(0).Value)))
+        Assert.Equal("BrisaLor 1.0 - trial, working hours 08:00 and 17:00", OnUi(oForm, Function() oForm.Text))
+        Assert.Equal("Trial: at most 100 proxies per saved list.", OnUi(oForm, Function() Ctl(oForm, "lblLimitInfo").Text))
+        ' A missing sources file takes the exit path.
+        File.Delete(Path.Combine(Dir, "ProxySources.txt"))
+        Assert.NotEqual(RETVAL.Ok, OnUi(oForm, Function() CType(CallMember(oForm, "DoLoadProxySourcesFile", False), RETVAL)))
+        CloseApp(oForm)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsAreCheckedSavedAndShownAgainAfterARestart()
+        Dim oForm As Form = StartApp()
+        ' Saving is allowed once the program is Ready; the button is the one the program enables.
+        OnUi(oForm, Sub() Ctl(oForm, "btnOption").Enabled = True)
+        Click(oForm, "btnOption")
+        Dim oOptions As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                oOptions = OpenForm("frmOptions")
+                                Return oOptions IsNot Nothing
+                            End Function, 10000))
+        OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
+        Click(oOptions, "cmdOkay")
+        Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
+        OnUi(oOptions, Sub()
+                           Ctl(oOptions, "txtProxySourceUrls").Text = "http://127.0.0.1:" & Port & "/sources/list2.onion," & vbCrLf & "127.0.0.1:" & Port & "/sources/list1.onion"
+                           Ctl(oOptions, "txtFast").Text = "800"
+                           Ctl(oOptions, "txtSlow").Text = "4000"
+                       End Sub)
+        Click(oOptions, "cmdOkay")
+        Assert.True(WaitFor(Function() OpenForm("frmOptions") Is Nothing, 10000))
+        Assert.Equal(2, OnUi(oForm, Function() CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows.Count))
+        CloseApp(oForm)
+
+        ' A restart reads the settings file again.
+        strProxySourceUrls = String.Empty
+        intSetFast = 1000
+        intSetSlow = 5000
+        oForm = StartApp(False)
+        Assert.Equal(800, intSetFast)
+        Assert.Equal(4000, intSetSlow)
+        Assert.Equal("http://127.0.0.1:" & Port & "/sources/list2.onion," & "http://127.0.0.1:" & Port & "/sources/list1.onion", g_sProxySourceUrls)
+        Assert.Equal("http://127.0.0.1:" & Port & "/sources/list1.onion", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows(1).Cells(0).Value)))
+        CloseApp(oForm)
+    End Sub
+
+    <Fact>
+    Public Sub TrialRecordIsWrittenThenReadAndRunsOut()
+        Dim sRecord As String = Path.Combine(Dir, "BrisaLor.idx")
+        Dim oSettings As New clsSettingsGlobal
+        File.Delete(sRecord)
+        Assert.Equal(RETVAL.Ok, oSettings.AUT_Read_Time_And_Since())
+        Assert.True(File.Exists(sRecord))
+        Assert.Equal("17:00", oSettings.eAfterWorkingTime.ToString("HH:mm"))
+        File.WriteAllLines(sRecord, New String() {Date.Today.AddDays(-11).ToString("yyyy-MM-dd"), "07:30", "16:00"})
+        Assert.Equal(RETVAL.EX_SYSTEM_REQ_BY_USER_UNABLE, oSettings.AUT_Read_Time_And_Since())
+        File.WriteAllText(sRecord, "not a record")
+        Assert.Equal(RETVAL.EX_UNKNOWN, oSettings.AUT_Read_Time_And_Since())
+        File.Delete(sRecord)
+    End Sub
+End Class
