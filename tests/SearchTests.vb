@@ -1,12 +1,6 @@
 Imports BrisaLor
 
 Public Class SearchTests
-    Private Shared Function StartReady() As Form
-        Dim oForm As Form = StartApp()
-        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = LNG.ststReady, 20000))
-        Return oForm
-    End Function
-
     Private Shared Function TypeOf_(ByVal sIP As String) As ProxyAnonymity
         SyncLock lockListProxy
             Return lstProxy.Values.First(Function(p) p.strIP = sIP).typAnonymity

@@ -16,10 +16,8 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub OptionsAreCheckedSavedAndShownAgainAfterARestart()
-        Dim oForm As Form = StartApp()
-        ' Saving is allowed once the program is Ready; the button is the one the program enables.
-        OnUi(oForm, Sub() Ctl(oForm, "btnOption").Enabled = True)
-        Click(oForm, "btnOption")
+        Dim oForm As Form = StartReady()
+        oForm.BeginInvoke(New Action(Sub() CallMember(oForm, "DoBtnOptionClick", Nothing, EventArgs.Empty)))
         Dim oOptions As Form = Nothing
         Assert.True(WaitFor(Function()
                                 oOptions = OpenForm("frmOptions")

@@ -37,26 +37,56 @@ Public Module Ui
         Stubs.Web.CountryServiceUp = True
     End Sub
 
+    Private m_oUiThread As Control
+
     ''' <summary>
-    ''' Creates the main form through My.MyApplication and runs it until it has been shown.
+    ''' One UI thread for every test's form: the drawing library is used from one thread only.
+    ''' </summary>
+    Private ReadOnly Property UiThread As Control
+        Get
+            If m_oUiThread Is Nothing Then
+                Dim evtReady As New ManualResetEvent(False)
+                Dim th As New Thread(Sub()
+                                         m_oUiThread = New Control()
+                                         m_oUiThread.CreateControl()
+                                         evtReady.Set()
+                                         Application.Run()
+                                     End Sub)
+                th.SetApartmentState(ApartmentState.STA)
+                th.IsBackground = True
+                th.Start()
+                evtReady.WaitOne()
+            End If
+            Return m_oUiThread
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Creates the main form through My.MyApplication and shows it, as the start-up does.
     ''' </summary>
     Public Function StartApp(Optional ByVal bFreshFiles As Boolean = True) As Form
         If bFreshFiles Then FreshFiles()
         BrisaLor.eState = BrisaLor.STATE.Stop
-        Dim oForm As Form = Nothing
         Dim evtShown As New ManualResetEvent(False)
-        Dim th As New Thread(Sub()
-                                 Dim tApp As Type = GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.My.MyApplication")
-                                 Dim oApp As Object = Activator.CreateInstance(tApp, True)
-                                 tApp.GetMethod("OnCreateMainForm", AnyMember).Invoke(oApp, Nothing)
-                                 oForm = CType(tApp.GetProperty("MainForm", AnyMember).GetValue(oApp), Form)
-                                 AddHandler oForm.Shown, Sub() evtShown.Set()
-                                 Application.Run(oForm)
-                             End Sub)
-        th.SetApartmentState(ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
+        Dim oForm As Form = OnUi(UiThread, Function()
+                                               Dim tApp As Type = GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.My.MyApplication")
+                                               Dim oApp As Object = Activator.CreateInstance(tApp, True)
+                                               tApp.GetMethod("OnCreateMainForm", AnyMember).Invoke(oApp, Nothing)
+                                               Dim oMain As Form = CType(tApp.GetProperty("MainForm", AnyMember).GetValue(oApp), Form)
+                                               AddHandler oMain.Shown, Sub() evtShown.Set()
+                                               oMain.Show()
+                                               Return oMain
+                                           End Function)
         Assert.True(evtShown.WaitOne(60000), "the main window was not shown")
+        Return oForm
+    End Function
+
+    ''' <summary>
+    ''' Starts the program and waits until it has found the country and shows Ready.
+    ''' </summary>
+    Public Function StartReady() As Form
+        Dim oForm As Form = StartApp()
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = BrisaLor.LNG.ststReady, 20000))
         Return oForm
     End Function
 
