@@ -495,6 +495,9 @@ Partial Public Class Form1
                     lstProxy.Add(oneProxy.strIP & strPortSeparator & oneProxy.strPort, oneProxy)
                 End SyncLock
                 UpdateProxyRow(oneProxy)
+            ElseIf bStopThreads Then
+                ' Nothing was found to check, and nothing more will come.
+                Exit Do
             End If
         Loop
     End Sub

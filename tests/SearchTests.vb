@@ -49,11 +49,19 @@ Public Class SearchTests
         Dim oForm As Form = StartReady()
         Dim oGrid As DataGridView = CType(Ctl(oForm, "dgLocalSources"), DataGridView)
         OnUi(oForm, Sub() CType(Ctl(oForm, "tabMainTab"), TabControl).SelectedIndex = 1)
+        CallMember(oForm, "DoModeText")
+        Assert.Equal(LNG.ststModeLocalSources, OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(1).Text))
         m_bSettings_OK = False
         Click(oForm, "btnFinder")
         Assert.Equal(LNG.msgSefSet, Answer("OK"))
         m_bSettings_OK = True
         Dim sFile As String = Path.Combine(Dir, "LocalProxies.txt")
+        ' A list without proxies ends the check too.
+        File.WriteAllText(sFile, "no proxies here" & vbLf)
+        Click(oForm, "btnFinder")
+        Assert.Equal(strTerminatedAllChecks, Answer("OK", 30000))
+        Assert.True(WaitFor(Function() eState = STATE.Stop, 5000))
+        OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
         File.WriteAllLines(sFile, New String() {"127.0.0.2:" & (Port + 1), "127.0.0.4 " & (Port + 3)})
         Click(oForm, "btnFinder")
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 60000))
