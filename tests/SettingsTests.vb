@@ -23,6 +23,10 @@ Public Class SettingsTests
                                 oOptions = OpenForm("frmOptions")
                                 Return oOptions IsNot Nothing
                             End Function, 10000))
+        ' The free account cannot switch the judge on.
+        oOptions.BeginInvoke(New Action(Sub() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked = True))
+        Assert.Equal("Sorry FREE edition does not support proxy judging.", Answer("OK"))
+        Assert.False(OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked))
         OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
         Click(oOptions, "cmdOkay")
         Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
@@ -45,6 +49,22 @@ Public Class SettingsTests
         Assert.Equal(4000, intSetSlow)
         Assert.Equal("http://127.0.0.1:" & Port & "/sources/list2.onion," & "http://127.0.0.1:" & Port & "/sources/list1.onion", g_sProxySourceUrls)
         Assert.Equal("http://127.0.0.1:" & Port & "/sources/list1.onion", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows(1).Cells(0).Value)))
+        CloseApp(oForm)
+    End Sub
+
+    <Fact>
+    Public Sub AutostartChecksTheSavedListAgain()
+        FreshFiles()
+        Dim sList As String = Path.Combine(Dir, "autostart.txt")
+        File.WriteAllText(sList, "127.0.0.2:" & (Port + 1) & vbTab & "Localnet" & vbLf)
+        Dim sIni As String = Path.Combine(Dir, "BrisaLor.ini")
+        File.WriteAllText(sIni, File.ReadAllText(sIni).Replace("AutoStart=0", "AutoStart=2").Replace("ProxyFile=", "ProxyFile=" & sList))
+        Dim oForm As Form = StartApp(False)
+        Assert.Equal(strTerminatedAllChecks, Answer("OK", 30000))
+        SyncLock lockListProxy
+            Assert.Equal(ProxyAnonymity.Transparent, lstProxy("127.0.0.2:" & (Port + 1)).typAnonymity)
+        End SyncLock
+        dSettingsGlobal.eStart = START_AUTOSTART.Do_Nothing
         CloseApp(oForm)
     End Sub
 
