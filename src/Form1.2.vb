@@ -274,6 +274,7 @@ Partial Public Class Form1
 
     Private Sub StartSingleGUI()
         procStartNewInstance = New Thread(0 To threadsToTerminateStart - 1) {}
+        ThreadChecker = procStartNewInstance
 
         If bExpertMode Then
             ' With bStopThreads already True, each checker thread exits as soon as no proxy is
@@ -306,12 +307,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub RunSingleGUI()
         procInterfaceStuff = New Thread(0 To threadsToTerminateToClose - 1) {}
+        ThreadRadify = procInterfaceStuff
         manualStartNewInstance = New AutoResetEvent(0 To threadsToTerminateToClose - 1) {}
         lastStartupReportText = New String(0 To threadsToTerminateToClose - 1) {}
         lastStartupReportTextLower = New String(0 To threadsToTerminateToClose - 1) {}
         lastServerDWN = New ResponseCode(0 To threadsToTerminateToClose - 1) {}
 
         procStartNewInstance = New Thread(0 To threadsToTerminateStart - 1) {}
+        ThreadChecker = procStartNewInstance
 
         Dim intCurrentThread As Integer = 0
         For intCurrentThread = 0 To threadsToTerminateToClose - 1

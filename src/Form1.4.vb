@@ -1054,6 +1054,7 @@ Partial Public Class Form1
     ''' crawl goes on, in the checker threads.
     ''' </summary>
     Private Sub Do_Proxy_Search_Internet()
+        ThreadManager = Thread.CurrentThread
         Me.Invoke(New voidDelegate(AddressOf DoPrepareSearchInternet))
         RunSingleGUI()
         DoEndSearch()
@@ -1063,6 +1064,7 @@ Partial Public Class Form1
     ''' Checks the proxies of the local source files.
     ''' </summary>
     Private Sub Do_Proxy_Search_Local()
+        ThreadManager = Thread.CurrentThread
         Dim _lstFiles As New List(Of String)
         Me.Invoke(New voidDelegate(AddressOf DoPrepareSearch))
         For Each _oRow As DataGridViewRow In Me.dgLocalSources.Rows

@@ -33,13 +33,27 @@ Public Class SearchTests
         Assert.Equal(PROXY_SPEED.Medium, dicAlreadyChecked("127.0.0.3:" & (Port + 2)).eSpeed)
         Assert.Equal(PROXY_SPEED.Slow, dicAlreadyChecked("127.0.0.4:" & (Port + 3)).eSpeed)
         Assert.Equal("Elite", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgvShowNewIP"), DataGridView).Rows(2).Cells(4).Value)))
+        CloseApp(oForm)
+    End Sub
 
-        ' Clear stops and empties the lists and grids.
+    <Fact>
+    Public Sub ClearStopsARunningSearchAndEmptiesItAll()
+        Dim oForm As Form = StartReady()
+        Click(oForm, "btnFinder")
+        Assert.True(WaitFor(Function() dicAlreadyChecked.Count >= 1, 30000))
+        ' Clear is offered while the search is paused.
+        Click(oForm, "btnFinder")
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnClear").Enabled), 5000))
         Click(oForm, "btnClear")
         Assert.Equal("Bạn muốn dừng chương trình?", Answer("Yes"))
         Assert.True(WaitFor(Function() ListNewProxy.Count = 0 And lstProxy.Count = 0 And dicAlreadyChecked.Count = 0, 5000))
+        Assert.Equal(STATE.Stop, eState)
+        ' The crawl and the checks are stopped: nothing comes back.
+        Threading.Thread.Sleep(8000)
+        Assert.Equal(0, ListNewProxy.Count + lstProxy.Count + dicAlreadyChecked.Count)
         Assert.Equal(0, OnUi(oForm, Function() CType(Ctl(oForm, "dgvShowNewIP"), DataGridView).Rows.Count))
         Assert.Equal(0, OnUi(oForm, Function() CType(Ctl(oForm, "dgvShowClient"), DataGridView).Rows.Count))
+        Assert.Null(Answer("OK", 1000))
         Assert.True(OnUi(oForm, Function() Ctl(oForm, "btnFinder").Enabled))
         CloseApp(oForm)
     End Sub

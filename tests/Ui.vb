@@ -66,7 +66,12 @@ Public Module Ui
     ''' </summary>
     Public Function StartApp(Optional ByVal bFreshFiles As Boolean = True) As Form
         If bFreshFiles Then FreshFiles()
+        ' A new process starts stopped, with empty lists.
         BrisaLor.eState = BrisaLor.STATE.Stop
+        BrisaLor.ListNewProxy.Clear()
+        BrisaLor.lstProxy.Clear()
+        BrisaLor.dicAlreadyChecked.Clear()
+        BrisaLor.ClientList.Clear()
         Dim evtShown As New ManualResetEvent(False)
         Dim oForm As Form = OnUi(UiThread, Function()
                                                Dim tApp As Type = GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.My.MyApplication")
