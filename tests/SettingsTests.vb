@@ -26,7 +26,8 @@ Public Class SettingsTests
         ' The free account cannot switch the judge on.
         oOptions.BeginInvoke(New Action(Sub() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked = True))
         Assert.Equal("Sorry FREE edition does not support proxy judging.", Answer("OK"))
-        Assert.False(OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked))
+        ' The handler unticks the box after the message returns.
+        Assert.True(WaitFor(Function() Not OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked), 5000))
         OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
         Click(oOptions, "cmdOkay")
         Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
