@@ -625,10 +625,8 @@ Partial Public Class Form1
     ''' slower than the slow threshold is not kept.
     ''' </summary>
     Private Sub UpdateProxyRow(ByVal oneProxy As clsProxy)
-        If dgvShowNewIP.InvokeRequired Then
-            dgvShowNewIP.Invoke(New Action(Of clsProxy)(AddressOf UpdateProxyRow), oneProxy)
-            Exit Sub
-        End If
+        ' Runs on the checker's thread: the crawl holds LockListNewProxy while it waits for the
+        ' window, so only the grid is updated on the window's thread.
         Dim oNewProxy As NewProxy = Nothing
         Dim oProx As New Proxy
         SyncLock LockListNewProxy
@@ -654,15 +652,17 @@ Partial Public Class Form1
             oNewProxy.ResponseTime = oneProxy.intResponseTime
             oNewProxy.ProxyStatus = PROXY_CHECK_STATUS.Checked
             oProx.sCountry = oNewProxy.ProxyCountry
-            SyncLock LockDataGridViewNewProxyInfo
-                For Each oRow As DataGridViewRow In dgvShowNewIP.Rows
-                    If CStr(oRow.Cells(0).Value) = oneProxy.strIP AndAlso CStr(oRow.Cells(1).Value) = oneProxy.strPort Then
-                        oRow.Cells(4).Value = oneProxy.typAnonymity.ToString()
-                        oRow.Cells(6).Value = oNewProxy.ProxyStatus.ToString()
-                        If oProx.eSpeed <> 0 And oProx.eType <> 0 Then oRow.Cells(5).Value = oProx.eSpeed.ToString() & " (" & oneProxy.intResponseTime & " ms)"
-                    End If
-                Next
-            End SyncLock
+            dgvShowNewIP.Invoke(New Action(Sub()
+                                               SyncLock LockDataGridViewNewProxyInfo
+                                                   For Each oRow As DataGridViewRow In dgvShowNewIP.Rows
+                                                       If CStr(oRow.Cells(0).Value) = oneProxy.strIP AndAlso CStr(oRow.Cells(1).Value) = oneProxy.strPort Then
+                                                           oRow.Cells(4).Value = oneProxy.typAnonymity.ToString()
+                                                           oRow.Cells(6).Value = oNewProxy.ProxyStatus.ToString()
+                                                           If oProx.eSpeed <> 0 And oProx.eType <> 0 Then oRow.Cells(5).Value = oProx.eSpeed.ToString() & " (" & oneProxy.intResponseTime & " ms)"
+                                                       End If
+                                                   Next
+                                               End SyncLock
+                                           End Sub))
         End If
         If oProx.eType <> 0 And oProx.eSpeed <> 0 Then
             oProx.sProxy = oneProxy.strIP & strPortSeparator & oneProxy.strPort

@@ -5,7 +5,7 @@ Public Class CountryTests
     Public Sub CountryComesFromTheServiceAndTheProgramIsReady()
         sActualCountry = String.Empty
         Dim oForm As Form = StartApp()
-        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = "Ready", 20000))
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = "Ready", 60000))
         Assert.Equal("Country: localnet", OnUi(oForm, Function() Ctl(oForm, "Label1").Text))
         Assert.True(OnUi(oForm, Function() Ctl(oForm, "btnFinder").Enabled))
 

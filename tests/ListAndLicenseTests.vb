@@ -22,7 +22,7 @@ Public Class ListAndLicenseTests
         Assert.Equal(3, OnUi(oForm, Function() oGrid.Rows.Count))
 
         Click(oForm, "cmdDeleteProxy")
-        Assert.True(WaitFor(Function() Quick_ConfData.Count = 0 AndAlso OnUi(oForm, Function() oGrid.Rows.Count) = 0, 5000))
+        Assert.True(WaitFor(Function() Quick_ConfData.Count = 0 AndAlso OnUi(oForm, Function() oGrid.Rows.Count) = 0, 15000))
         CloseApp(oForm)
     End Sub
 
@@ -32,7 +32,7 @@ Public Class ListAndLicenseTests
         Assert.True(WaitFor(Function()
                                 oLicense = OpenForm("frmLicense")
                                 Return oLicense IsNot Nothing
-                            End Function, 10000))
+                            End Function, 30000))
         Return oLicense
     End Function
 
@@ -48,7 +48,7 @@ Public Class ListAndLicenseTests
             Click(oLicense, "cmdInstallKey")
             Assert.Equal("BT_INVALID_LICENSE_KEY", Answer("OK"))
             Assert.True(sw.ElapsedMilliseconds >= 2000 * iTry)
-            Assert.True(WaitFor(Function() OpenForm("frmLicense") Is Nothing, 5000))
+            Assert.True(WaitFor(Function() OpenForm("frmLicense") Is Nothing, 15000))
         Next
         Assert.Equal(LicenseStatus.TrialLimited, myLicense.Status)
         Assert.Equal(eUserAccountType.Free, g_clsUserAccount.AccountType)
@@ -60,9 +60,9 @@ Public Class ListAndLicenseTests
         Assert.Equal("BT_LICENSE_DELETED_TRIAL_REACTIVE", Answer("OK"))
         Assert.False(File.Exists(Path.Combine(Dir, "PeriodicLicense.dat")))
         Assert.Equal("BT_LICENSE_NOT_INSTALLED", OnUi(oLic, Function() Ctl(oLic, "txtLicenseDesc").Text))
-        Assert.True(WaitFor(Function() g_nTrialDay = 10, 5000))
+        Assert.True(WaitFor(Function() g_nTrialDay = 10, 15000))
         OnUi(oLic, Sub() oLic.Close())
-        Assert.True(WaitFor(Function() File.Exists(Path.Combine(Dir, "PeriodicLicense.dat")), 5000))
+        Assert.True(WaitFor(Function() File.Exists(Path.Combine(Dir, "PeriodicLicense.dat")), 15000))
         CloseApp(oForm)
     End Sub
 

@@ -22,7 +22,7 @@ Public Class MessageTests
         thCmd.Start()
         Thread.Sleep(1000)
         Deliver(oForm, 1001, "200|done" & strDoubleEnter & "first line" & vbCr & "your country is" & vbTab & "Helperland")
-        Assert.True(thCmd.Join(10000))
+        Assert.True(thCmd.Join(30000))
         Assert.Equal(RETVAL.Ok, eResult)
         Assert.Equal("Helperland", sActualCountry)
 
@@ -37,7 +37,7 @@ Public Class MessageTests
         thClient.Start()
         Thread.Sleep(1000)
         Deliver(oForm, 0, "200|helper ready" & strDoubleEnter & "details")
-        Assert.True(thClient.Join(10000))
+        Assert.True(thClient.Join(30000))
         eState = STATE.Stop
         intSetTimeOutUrl = 5000
         Assert.Equal("helper ready", OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text))

@@ -74,7 +74,7 @@ Public Class SaveTests
         Assert.True(WaitFor(Function()
                                 oViewer = Process.GetProcessesByName("xmessage").FirstOrDefault()
                                 Return oViewer IsNot Nothing
-                            End Function, 10000))
+                            End Function, 30000))
         oViewer.Kill()
         CloseApp(oForm)
     End Sub

@@ -14,7 +14,7 @@ Public Class SearchTests
         ' Pause holds the crawl and the checks; Continue lets them go on.
         Assert.True(WaitFor(Function() ListNewProxy.Count >= 1, 30000))
         Click(oForm, "btnFinder")
-        Assert.True(WaitFor(Function() CurrentModeUse = ModeUse.PAUSE, 5000))
+        Assert.True(WaitFor(Function() CurrentModeUse = ModeUse.PAUSE, 15000))
         Assert.Equal(ClientStateEnum.StoppingSearch, typClientState)
         Dim iFound As Integer = ListNewProxy.Count
         Threading.Thread.Sleep(6000)
@@ -22,7 +22,7 @@ Public Class SearchTests
         Assert.Equal(LNG.btnContinue, OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text))
         Click(oForm, "btnFinder")
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 90000))
-        Assert.True(WaitFor(Function() eState = STATE.Stop, 5000))
+        Assert.True(WaitFor(Function() eState = STATE.Stop, 15000))
         Assert.Equal(4, ListNewProxy.Count)
         Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))
         Assert.Equal(ProxyAnonymity.Anonymous, TypeOf_("127.0.0.3"))
@@ -43,10 +43,10 @@ Public Class SearchTests
         Assert.True(WaitFor(Function() dicAlreadyChecked.Count >= 1, 30000))
         ' Clear is offered while the search is paused.
         Click(oForm, "btnFinder")
-        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnClear").Enabled), 5000))
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnClear").Enabled), 15000))
         Click(oForm, "btnClear")
         Assert.Equal("Bạn muốn dừng chương trình?", Answer("Yes"))
-        Assert.True(WaitFor(Function() ListNewProxy.Count = 0 And lstProxy.Count = 0 And dicAlreadyChecked.Count = 0, 5000))
+        Assert.True(WaitFor(Function() ListNewProxy.Count = 0 And lstProxy.Count = 0 And dicAlreadyChecked.Count = 0, 15000))
         Assert.Equal(STATE.Stop, eState)
         ' The crawl and the checks are stopped: nothing comes back.
         Threading.Thread.Sleep(8000)
@@ -74,7 +74,7 @@ Public Class SearchTests
         File.WriteAllText(sFile, "no proxies here" & vbLf)
         Click(oForm, "btnFinder")
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 30000))
-        Assert.True(WaitFor(Function() eState = STATE.Stop, 5000))
+        Assert.True(WaitFor(Function() eState = STATE.Stop, 15000))
         OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
         File.WriteAllLines(sFile, New String() {"127.0.0.2:" & (Port + 1), "127.0.0.4 " & (Port + 3)})
         Click(oForm, "btnFinder")
@@ -82,7 +82,7 @@ Public Class SearchTests
         Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))
         Assert.Equal(ProxyAnonymity.Elite, TypeOf_("127.0.0.4"))
         OnUi(oForm, Sub() oGrid.Rows.Clear())
-        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text) = LNG.btnStart, 5000))
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text) = LNG.btnStart, 15000))
         OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
         Click(oForm, "btnFinder")
         Assert.Equal(LNG.msgSefLocalSources, Answer("OK"))

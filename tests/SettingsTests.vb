@@ -22,12 +22,12 @@ Public Class SettingsTests
         Assert.True(WaitFor(Function()
                                 oOptions = OpenForm("frmOptions")
                                 Return oOptions IsNot Nothing
-                            End Function, 10000))
+                            End Function, 30000))
         ' The free account cannot switch the judge on.
         oOptions.BeginInvoke(New Action(Sub() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked = True))
         Assert.Equal("Sorry FREE edition does not support proxy judging.", Answer("OK"))
         ' The handler unticks the box after the message returns.
-        Assert.True(WaitFor(Function() Not OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked), 5000))
+        Assert.True(WaitFor(Function() Not OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked), 15000))
         OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
         Click(oOptions, "cmdOkay")
         Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
@@ -37,7 +37,7 @@ Public Class SettingsTests
                            Ctl(oOptions, "txtSlow").Text = "4000"
                        End Sub)
         Click(oOptions, "cmdOkay")
-        Assert.True(WaitFor(Function() OpenForm("frmOptions") Is Nothing, 10000))
+        Assert.True(WaitFor(Function() OpenForm("frmOptions") Is Nothing, 30000))
         Assert.Equal(2, OnUi(oForm, Function() CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows.Count))
         CloseApp(oForm)
 

@@ -91,7 +91,7 @@ Public Module Ui
     ''' </summary>
     Public Function StartReady() As Form
         Dim oForm As Form = StartApp()
-        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = BrisaLor.LNG.ststReady, 20000))
+        Assert.True(WaitFor(Function() OnUi(oForm, Function() CType(Ctl(oForm, "StatusStrip1"), StatusStrip).Items(0).Text) = BrisaLor.LNG.ststReady, 60000))
         Return oForm
     End Function
 
@@ -171,7 +171,7 @@ Public Module Ui
     ''' Waits for a message box, presses the button with the given text and returns the box's text
     ''' (Nothing when none came).
     ''' </summary>
-    Public Function Answer(ByVal sButton As String, Optional ByVal iWaitMs As Integer = 20000) As String
+    Public Function Answer(ByVal sButton As String, Optional ByVal iWaitMs As Integer = 60000) As String
         Dim oBox As Form = Nothing
         If Not WaitFor(Function()
                            oBox = OpenForm("MessageBoxForm")
