@@ -165,7 +165,7 @@ Partial Public Class Form1
         tabDebug.TabPages.Remove(tabGeoStuff)
         tabDebug.TabPages.Remove(tabRawAttributes)
         LoadSettings()
-        EnableInterface(False, False, False, False, False)
+        DoEnableControlsProxySource(False, False, False, False, False)
         mainSplitter.Width = Me.Width - menuExportImport.Width
         FillSortByComboBox()
     End Sub
@@ -293,9 +293,9 @@ Partial Public Class Form1
             Next intCurrentThread
         End If
 
-        Call EnableInterface(False, True, True, False)
-        Call SetExportSizeAndImportState(True, True, True, True)
-        Call EnableInterface(True, True, True, False, True)
+        Call DoEnableControls(False, True, True, False)
+        Call DoEnableControlsSearchInternet(True, True, True, True)
+        Call DoEnableControlsProxySource(True, True, True, False, True)
         Call DoStatusText(strTerminatedAllChecks)
 
         MsgBox(strTerminatedAllChecks)
@@ -351,8 +351,8 @@ Partial Public Class Form1
             Next intCurrentThread
         End If
 
-        Call EnableInterface(False, True, True, False)
-        Call EnableInterface(True, True, True, False, True)
+        Call DoEnableControls(False, True, True, False)
+        Call DoEnableControlsProxySource(True, True, True, False, True)
         Call DoStatusText(strTerminatedAllChecks)
 
         MsgBox(strTerminatedAllChecks)
@@ -579,18 +579,6 @@ Partial Public Class Form1
         rdbProxySpeedSlow.Checked = bProxySpeedSlow
         RefreshLicense()
         SetCheckboxes()
-    End Sub
-
-    Private Sub EnableInterface(ByVal bFinder As Boolean, ByVal bOption As Boolean, ByVal bClear As Boolean, ByVal bUpdate As Boolean)
-        DoEnableControls(bFinder, bOption, bClear, bUpdate)
-    End Sub
-
-    Private Sub EnableInterface(ByVal bGroup As Boolean, ByVal bSelectFile As Boolean, ByVal bOpenFile As Boolean, ByVal bNewer As Boolean, ByVal bClipboard As Boolean)
-        DoEnableControlsProxySource(bGroup, bSelectFile, bOpenFile, bNewer, bClipboard)
-    End Sub
-
-    Private Sub SetExportSizeAndImportState(ByVal bAdd As Boolean, ByVal bRemove As Boolean, ByVal bEdit As Boolean, ByVal bSave As Boolean)
-        DoEnableControlsSearchInternet(bAdd, bRemove, bEdit, bSave)
     End Sub
 
     ''' <summary>

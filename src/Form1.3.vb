@@ -490,9 +490,9 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
             Me.dgvShowNewIP.Rows.Clear()
             Me.lbsTotalFoundProxy.Text = "Tổng số Proxy được tìm thấy: 0"
 
-            Me.EnabledControl(True, False, True, True)
-            Me.EnabledMenu(True, True, True, True)
-            Me.EnabledControl(False, False, False, False, False)
+            Me.DoEnableControls(True, False, True, True)
+            Me.DoEnableControlsSearchInternet(True, True, True, True)
+            Me.DoEnableControlsProxySource(False, False, False, False, False)
             Me.btnFinder.Text = LNG.btnStart
             DoStatusText("Đã dừng chương trình!")
             CurrentModeUse = ModeUse.STOP
@@ -509,17 +509,5 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
         SyncLock LockDataGridViewStatus
             Me.dgvShowStatus.Rows.Clear()
         End SyncLock
-    End Sub
-
-    Private Sub EnabledControl(ByVal bFinder As Boolean, ByVal bOption As Boolean, ByVal bClear As Boolean, ByVal bUpdate As Boolean)
-        DoEnableControls(bFinder, bOption, bClear, bUpdate)
-    End Sub
-
-    Private Sub EnabledControl(ByVal bGroup As Boolean, ByVal bSelectFile As Boolean, ByVal bOpenFile As Boolean, ByVal bNewer As Boolean, ByVal bClipboard As Boolean)
-        DoEnableControlsProxySource(bGroup, bSelectFile, bOpenFile, bNewer, bClipboard)
-    End Sub
-
-    Private Sub EnabledMenu(ByVal bAdd As Boolean, ByVal bRemove As Boolean, ByVal bEdit As Boolean, ByVal bSave As Boolean)
-        DoEnableControlsSearchInternet(bAdd, bRemove, bEdit, bSave)
     End Sub
 End Class
