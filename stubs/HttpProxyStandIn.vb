@@ -35,10 +35,6 @@ Public Class HttpProxyStandIn
         th.Start()
     End Sub
 
-    Public Sub [Stop]()
-        m_oListener.Stop()
-    End Sub
-
     Private Sub AcceptLoop()
         While True
             Try

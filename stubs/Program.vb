@@ -19,7 +19,7 @@ Public Module Program
 End Module
 
 ''' <summary>
-''' The web stand-in and its three proxies, started and stopped together.
+''' The web stand-in and its three proxies, started together.
 ''' </summary>
 Public Class StubServers
     Public ReadOnly Web As WebStandIn
@@ -41,13 +41,6 @@ Public Class StubServers
         Web.Start()
         For Each oProxy As HttpProxyStandIn In Proxies
             oProxy.Start()
-        Next
-    End Sub
-
-    Public Sub [Stop]()
-        Web.Stop()
-        For Each oProxy As HttpProxyStandIn In Proxies
-            oProxy.Stop()
         Next
     End Sub
 End Class

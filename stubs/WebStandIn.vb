@@ -25,10 +25,6 @@ Public Class WebStandIn
         m_thLoop.Start()
     End Sub
 
-    Public Sub [Stop]()
-        m_oListener.Close()
-    End Sub
-
     Private Sub AcceptLoop()
         While m_oListener.IsListening
             Try

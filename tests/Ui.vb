@@ -186,13 +186,4 @@ Public Module Ui
         WaitFor(Function() Not oBox.Visible, 5000)
         Return sText
     End Function
-
-    ''' <summary>
-    ''' The program's module of globals.
-    ''' </summary>
-    Public ReadOnly Property Globals As Type
-        Get
-            Return GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.modGlobals")
-        End Get
-    End Property
 End Module
