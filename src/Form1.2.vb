@@ -535,51 +535,43 @@ Partial Public Class Form1
                 If iEq > 0 AndAlso Not sLine.TrimStart().StartsWith("#") Then dicSet(sLine.Substring(0, iEq).Trim()) = sLine.Substring(iEq + 1).Trim()
             Next
         End If
-        Dim GetSet As Func(Of String, String, String) = Function(sKey, sDefault) If(dicSet.ContainsKey(sKey), dicSet(sKey), sDefault)
-        strProxySourceUrls = GetSet("ProxySourceUrls", String.Empty).Replace(",", vbTab)
+        strProxySourceUrls = GetSet(dicSet, "ProxySourceUrls", String.Empty).Replace(",", vbTab)
         dSettingsGlobal.bIniSourceChanged = strProxySourceUrls <> String.Empty
-        intSetFast = CInt(GetSet("Fast", intSetFast))
-        intSetMedium = CInt(GetSet("Medium", intSetMedium))
-        intSetSlow = CInt(GetSet("Slow", intSetSlow))
-        intSetTimeOutUrl = CInt(GetSet("TimeOutConnect", intSetTimeOutUrl))
-        intSetTimeOutRespons = CInt(GetSet("TimeOutReadWrite", intSetTimeOutRespons))
-        intSetTimeOutSearchUrl = CInt(GetSet("TimeOutSearchUrl", intSetTimeOutSearchUrl))
-        intSetNrLoopsActualPath = CInt(GetSet("NrLoopsActualPath", intSetNrLoopsActualPath))
-        m_bSettings_OK = CBool(GetSet("CheckAnonymity", m_bSettings_OK))
-        bSettingsCheckServer = CBool(GetSet("CheckServer", bSettingsCheckServer))
-        bSettingsCheckUseRedirect = CBool(GetSet("UseRedirect", bSettingsCheckUseRedirect))
-        bSettingsCheckCountryCode = CBool(GetSet("CheckCountryCode", bSettingsCheckCountryCode))
-        bProxyLevelTransparent = CBool(GetSet("LevelTransparent", bProxyLevelTransparent))
-        bProxyLevelAnonymous = CBool(GetSet("LevelAnonymous", bProxyLevelAnonymous))
-        bProxyLevelElite = CBool(GetSet("LevelElite", bProxyLevelElite))
-        bProxySpeedFast = CBool(GetSet("SpeedFast", bProxySpeedFast))
-        bProxySpeedMedium = CBool(GetSet("SpeedMedium", bProxySpeedMedium))
-        bProxySpeedSlow = CBool(GetSet("SpeedSlow", bProxySpeedSlow))
+        intSetFast = CInt(GetSet(dicSet, "Fast", intSetFast))
+        intSetMedium = CInt(GetSet(dicSet, "Medium", intSetMedium))
+        intSetSlow = CInt(GetSet(dicSet, "Slow", intSetSlow))
+        intSetTimeOutUrl = CInt(GetSet(dicSet, "TimeOutConnect", intSetTimeOutUrl))
+        intSetTimeOutRespons = CInt(GetSet(dicSet, "TimeOutReadWrite", intSetTimeOutRespons))
+        intSetTimeOutSearchUrl = CInt(GetSet(dicSet, "TimeOutSearchUrl", intSetTimeOutSearchUrl))
+        intSetNrLoopsActualPath = CInt(GetSet(dicSet, "NrLoopsActualPath", intSetNrLoopsActualPath))
+        m_bSettings_OK = CBool(GetSet(dicSet, "CheckAnonymity", m_bSettings_OK))
+        bSettingsCheckServer = CBool(GetSet(dicSet, "CheckServer", bSettingsCheckServer))
+        bSettingsCheckUseRedirect = CBool(GetSet(dicSet, "UseRedirect", bSettingsCheckUseRedirect))
+        bSettingsCheckCountryCode = CBool(GetSet(dicSet, "CheckCountryCode", bSettingsCheckCountryCode))
         ' Only the autostart that checks the saved list again can be chosen; an unlimited start
         ' needs a licence.
-        If GetSet("AutoStart", "0") = CStr(START_AUTOSTART.Latest_30) Then dSettingsGlobal.eStart = START_AUTOSTART.Latest_30
-        strApprox_CountryOpt_Url = GetSet("CountryUrl", String.Empty)
-        strUrlTocCheck = GetSet("UrlToCheck", String.Empty)
-        strUrlTocCheck02 = GetSet("UrlToCheck02", String.Empty)
-        strUrlTocCheck03 = GetSet("UrlToCheck03", String.Empty)
-        strAttrib_TestSearch01 = GetSet("TestSearch01", String.Empty)
-        strAttrib_TestSearch02 = GetSet("TestSearch02", String.Empty)
-        strAttrib_TestSearch03 = GetSet("TestSearch03", String.Empty)
-        strCheckURL = GetSet("JudgeUrl", String.Empty)
-        strSearch = GetSet("MyAddress", String.Empty)
-        updateInfo.strUpdateURL = GetSet("UpdateUrl", String.Empty)
+        If GetSet(dicSet, "AutoStart", "0") = CStr(START_AUTOSTART.Latest_30) Then dSettingsGlobal.eStart = START_AUTOSTART.Latest_30
+        strApprox_CountryOpt_Url = GetSet(dicSet, "CountryUrl", String.Empty)
+        strUrlTocCheck = GetSet(dicSet, "UrlToCheck", String.Empty)
+        strUrlTocCheck02 = GetSet(dicSet, "UrlToCheck02", String.Empty)
+        strUrlTocCheck03 = GetSet(dicSet, "UrlToCheck03", String.Empty)
+        strAttrib_TestSearch01 = GetSet(dicSet, "TestSearch01", String.Empty)
+        strAttrib_TestSearch02 = GetSet(dicSet, "TestSearch02", String.Empty)
+        strAttrib_TestSearch03 = GetSet(dicSet, "TestSearch03", String.Empty)
+        strCheckURL = GetSet(dicSet, "JudgeUrl", String.Empty)
+        strSearch = GetSet(dicSet, "MyAddress", String.Empty)
+        updateInfo.strUpdateURL = GetSet(dicSet, "UpdateUrl", String.Empty)
         updateInfo.strDisplayURL = updateInfo.strUpdateURL
-        URL_PURCHASE_ONLINE = GetSet("PurchaseUrl", String.Empty)
-        txtFileName.Text = GetSet("ProxyFile", String.Empty)
-        rdbProxyLevelTransparent.Checked = bProxyLevelTransparent
-        rdbProxyLevelAnonymous.Checked = bProxyLevelAnonymous
-        rdbProxyLevelElite.Checked = bProxyLevelElite
-        rdbProxySpeedFast.Checked = bProxySpeedFast
-        rdbProxySpeedMedium.Checked = bProxySpeedMedium
-        rdbProxySpeedSlow.Checked = bProxySpeedSlow
+        URL_PURCHASE_ONLINE = GetSet(dicSet, "PurchaseUrl", String.Empty)
+        txtFileName.Text = GetSet(dicSet, "ProxyFile", String.Empty)
         RefreshLicense()
         SetCheckboxes()
     End Sub
+
+    Private Function GetSet(ByVal dicSet As Dictionary(Of String, String), ByVal sKey As String, ByVal sDefault As String) As String
+        If dicSet.ContainsKey(sKey) Then Return dicSet(sKey)
+        Return sDefault
+    End Function
 
     ''' <summary>
     ''' One client slot: starts its helper, waits for the helper's start report that DefWndProc puts
@@ -639,23 +631,30 @@ Partial Public Class Form1
             oNewProxy.ProxyMode = [Enum].Parse(GetType(VPN_MODE), oneProxy.typAnonymity.ToString())
             oNewProxy.ResponseTime = oneProxy.intResponseTime
             oNewProxy.ProxyStatus = PROXY_CHECK_STATUS.Checked
+            If oProx.eSpeed <> 0 And oProx.eType <> 0 Then oNewProxy.ResultInfo = oProx.eSpeed.ToString() & " (" & oneProxy.intResponseTime & " ms)"
             oProx.sCountry = oNewProxy.ProxyCountry
-            dgvShowNewIP.Invoke(New Action(Sub()
-                                               SyncLock LockDataGridViewNewProxyInfo
-                                                   For Each oRow As DataGridViewRow In dgvShowNewIP.Rows
-                                                       If CStr(oRow.Cells(0).Value) = oneProxy.strIP AndAlso CStr(oRow.Cells(1).Value) = oneProxy.strPort Then
-                                                           oRow.Cells(4).Value = oneProxy.typAnonymity.ToString()
-                                                           oRow.Cells(6).Value = oNewProxy.ProxyStatus.ToString()
-                                                           If oProx.eSpeed <> 0 And oProx.eType <> 0 Then oRow.Cells(5).Value = oProx.eSpeed.ToString() & " (" & oneProxy.intResponseTime & " ms)"
-                                                       End If
-                                                   Next
-                                               End SyncLock
-                                           End Sub))
+            DoShowProxyRow(oNewProxy)
         End If
         If oProx.eType <> 0 And oProx.eSpeed <> 0 Then
             oProx.sProxy = oneProxy.strIP & strPortSeparator & oneProxy.strPort
             SyncLock AlreadyCheckedLock
                 dicAlreadyChecked(oProx.sProxy) = oProx
+            End SyncLock
+        End If
+    End Sub
+
+    Private Sub DoShowProxyRow(ByVal newProxy As NewProxy)
+        If Me.dgvShowNewIP.InvokeRequired = True Then
+            Invoke(New SetProxyStatusCallback(AddressOf DoShowProxyRow), New Object() {newProxy})
+        Else
+            SyncLock LockDataGridViewNewProxyInfo
+                For Each oRow As DataGridViewRow In dgvShowNewIP.Rows
+                    If CStr(oRow.Cells(0).Value) = newProxy.IPAdress AndAlso CStr(oRow.Cells(1).Value) = newProxy.Port Then
+                        oRow.Cells(4).Value = newProxy.ProxyMode.ToString()
+                        oRow.Cells(5).Value = newProxy.ResultInfo
+                        oRow.Cells(6).Value = newProxy.ProxyStatus.ToString()
+                    End If
+                Next
             End SyncLock
         End If
     End Sub

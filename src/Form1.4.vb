@@ -1125,16 +1125,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DoEndSearch()
-        eState = STATE.Stop
-        Me.Invoke(New Action(Sub() Me.btnFinder.Text = LNG.btnStart))
+        If btnFinder.InvokeRequired = True Then
+            Me.Invoke(New voidDelegate(AddressOf DoEndSearch))
+        Else
+            eState = STATE.Stop
+            Me.btnFinder.Text = LNG.btnStart
+        End If
     End Sub
 
     ''' <summary>
-    ''' Writes the options, the filters and the addresses back into the settings file.
+    ''' Writes the options, the saved list's name and the addresses back into the settings file.
     ''' </summary>
     Private Sub DoStoreSettings()
         Dim _sLines As New List(Of String)
-        _sLines.Add("# BrisaLor settings: the options, the filters and every address the program calls.")
+        _sLines.Add("# BrisaLor settings: the options and every address the program calls.")
         _sLines.Add("ProxySourceUrls=" & IIf(strProxySourceUrls = g_csDefaultProxyListUrls.Replace(",", vbTab), String.Empty, g_sProxySourceUrls))
         _sLines.Add("Fast=" & intSetFast)
         _sLines.Add("Medium=" & intSetMedium)
@@ -1147,12 +1151,6 @@ Partial Public Class Form1
         _sLines.Add("CheckServer=" & bSettingsCheckServer)
         _sLines.Add("UseRedirect=" & bSettingsCheckUseRedirect)
         _sLines.Add("CheckCountryCode=" & bSettingsCheckCountryCode)
-        _sLines.Add("LevelTransparent=" & bProxyLevelTransparent)
-        _sLines.Add("LevelAnonymous=" & bProxyLevelAnonymous)
-        _sLines.Add("LevelElite=" & bProxyLevelElite)
-        _sLines.Add("SpeedFast=" & bProxySpeedFast)
-        _sLines.Add("SpeedMedium=" & bProxySpeedMedium)
-        _sLines.Add("SpeedSlow=" & bProxySpeedSlow)
         _sLines.Add("AutoStart=" & CInt(dSettingsGlobal.eStart))
         _sLines.Add("ProxyFile=" & Me.txtFileName.Text.Trim())
         _sLines.Add("CountryUrl=" & strApprox_CountryOpt_Url)
@@ -1221,7 +1219,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DoLoadProxysFile(ByVal objArgs As Object)
         Dim _bArgs As Boolean() = CType(objArgs, Boolean())
-        Dim _sFile As String = CStr(Me.Invoke(New Func(Of String)(Function() Me.txtFileName.Text.Trim())))
+        Dim _sFile As String = DoGetProxyFileName()
         If File.Exists(_sFile) = False Then Exit Sub
         If _bArgs(0) Then
             SyncLock LockListNewProxy
@@ -1238,7 +1236,7 @@ Partial Public Class Form1
     ''' over to the autopilot is offered only then.
     ''' </summary>
     Private Sub DoReadListNewerThan2MinutesCount()
-        Dim _sFile As String = CStr(Me.Invoke(New Func(Of String)(Function() Me.txtFileName.Text.Trim())))
+        Dim _sFile As String = DoGetProxyFileName()
         Dim _iCount As Integer = 0
         If File.Exists(_sFile) AndAlso File.GetLastWriteTime(_sFile) > Now.AddMinutes(-2) Then
             For Each _sLine As String In File.ReadAllLines(_sFile)
@@ -1246,7 +1244,23 @@ Partial Public Class Form1
             Next
         End If
         eLastProxCheckCount = _iCount
-        Me.Invoke(New Action(Sub() Me.btnProxies3NewerSelectedFile.Visible = eLastProxCheckCount > 0))
+        DoShowNewerButton()
+    End Sub
+
+    Private Function DoGetProxyFileName() As String
+        If Me.txtFileName.InvokeRequired = True Then
+            Return CStr(Me.Invoke(New InvokeDoGetText(AddressOf DoGetProxyFileName)))
+        Else
+            Return Me.txtFileName.Text.Trim()
+        End If
+    End Function
+
+    Private Sub DoShowNewerButton()
+        If Me.btnProxies3NewerSelectedFile.InvokeRequired = True Then
+            Me.Invoke(New voidDelegate(AddressOf DoShowNewerButton))
+        Else
+            Me.btnProxies3NewerSelectedFile.Visible = eLastProxCheckCount > 0
+        End If
     End Sub
 
     Private Sub DoSetUserInfo(ByVal sName As String, ByVal sValue As String)

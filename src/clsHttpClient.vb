@@ -29,7 +29,7 @@ Public Class clsHttpClient
             oReq.ReadWriteTimeout = iReadTimeout
             oReq.AllowAutoRedirect = bAllowRedirect
             oReq.KeepAlive = bKeepAlive
-            If CanRemoveTrust Then oReq.ServerCertificateValidationCallback = Function(s, c, ch, e) True
+            If CanRemoveTrust Then oReq.ServerCertificateValidationCallback = AddressOf AcceptAnyCertificate
             If sProxy <> String.Empty Then
                 Dim sParts As String() = sProxy.Split(":"c)
                 oReq.Proxy = New clsCheckedProxy(New Uri("http://" & sParts(0) & ":" & sParts(1) & "/"))
@@ -72,6 +72,15 @@ Public Class clsHttpClient
             If oResp IsNot Nothing Then oResp.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The "insecure" choice: every server certificate is taken.
+    ''' </summary>
+    Private Shared Function AcceptAnyCertificate(ByVal sender As Object, ByVal oCert As System.Security.Cryptography.X509Certificates.X509Certificate,
+                                                 ByVal oChain As System.Security.Cryptography.X509Certificates.X509Chain,
+                                                 ByVal eErrors As System.Net.Security.SslPolicyErrors) As Boolean
+        Return True
+    End Function
 
     ''' <summary>
     ''' The proxy under check. Unlike WebProxy it is never bypassed, not even for a loopback

@@ -536,4 +536,5 @@ Public Delegate Sub InvokeDoEnableControlsSearchInternet(ByVal bAdd As Boolean, 
 Public Delegate Sub InvokeDoEnableControlsProxySource(ByVal bGroup As Boolean, ByVal bSelectFile As Boolean, ByVal bOpenFile As Boolean, ByVal bNewer As Boolean, ByVal bClipboard As Boolean)
 Public Delegate Sub InvokeDoStatusText(ByVal szText As String)
 Public Delegate Sub InvokeDoModeText()
+Public Delegate Function InvokeDoGetText() As String
 #End Region

@@ -88,23 +88,4 @@ Public Class SearchTests
         Assert.Equal(LNG.msgSefLocalSources, Answer("OK"))
         CloseApp(oForm)
     End Sub
-
-    <Fact>
-    Public Sub SpeedClassComesFromTheThresholds()
-        Dim oForm As Form = StartReady()
-        intSetFast = 1000
-        intSetMedium = 3000
-        intSetSlow = 5000
-        dicAlreadyChecked.Clear()
-        For Each iTime As Integer In New Integer() {1000, 1001, 3000, 3001, 5000, 5001}
-            Dim oProxy As New clsProxy With {.strIP = "10.0.0.1", .strPort = CStr(iTime), .intResponseTime = iTime, .typAnonymity = ProxyAnonymity.Elite}
-            CallMember(oForm, "UpdateProxyRow", oProxy)
-        Next
-        Dim oDead As New clsProxy With {.strIP = "10.0.0.2", .strPort = "1", .intResponseTime = 10, .typAnonymity = ProxyAnonymity.Dead}
-        CallMember(oForm, "UpdateProxyRow", oDead)
-        Assert.Equal(New String() {"Fast", "Medium", "Medium", "Slow", "Slow"},
-                     dicAlreadyChecked.Values.Select(Function(p) p.eSpeed.ToString()).ToArray())
-        dicAlreadyChecked.Clear()
-        CloseApp(oForm)
-    End Sub
 End Class

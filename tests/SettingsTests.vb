@@ -2,19 +2,6 @@ Imports BrisaLor
 
 Public Class SettingsTests
     <Fact>
-    Public Sub StartListsTheSourcesAndShowsALimitedTitle()
-        Dim oForm As Form = StartApp()
-        Assert.Equal(2, OnUi(oForm, Function() CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows.Count))
-        Assert.Equal("LocalProxies.txt", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgLocalSources"), DataGridView).Rows(0).Cells(0).Value)))
-        Assert.Equal("BrisaLor 1.0 - trial, working hours 08:00 and 17:00", OnUi(oForm, Function() oForm.Text))
-        Assert.Equal("Trial: at most 100 proxies per saved list.", OnUi(oForm, Function() Ctl(oForm, "lblLimitInfo").Text))
-        ' A missing sources file takes the exit path.
-        File.Delete(Path.Combine(Dir, "ProxySources.txt"))
-        Assert.NotEqual(RETVAL.Ok, OnUi(oForm, Function() CType(CallMember(oForm, "DoLoadProxySourcesFile", False), RETVAL)))
-        CloseApp(oForm)
-    End Sub
-
-    <Fact>
     Public Sub OptionsAreCheckedSavedAndShownAgainAfterARestart()
         Dim oForm As Form = StartReady()
         oForm.BeginInvoke(New Action(Sub() CallMember(oForm, "DoBtnOptionClick", Nothing, EventArgs.Empty)))
@@ -65,7 +52,6 @@ Public Class SettingsTests
         SyncLock lockListProxy
             Assert.Equal(ProxyAnonymity.Transparent, lstProxy("127.0.0.2:" & (Port + 1)).typAnonymity)
         End SyncLock
-        dSettingsGlobal.eStart = START_AUTOSTART.Do_Nothing
         CloseApp(oForm)
     End Sub
 

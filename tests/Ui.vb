@@ -72,6 +72,7 @@ Public Module Ui
         BrisaLor.lstProxy.Clear()
         BrisaLor.dicAlreadyChecked.Clear()
         BrisaLor.ClientList.Clear()
+        BrisaLor.dSettingsGlobal = New BrisaLor.clsSettingsGlobal
         Dim evtShown As New ManualResetEvent(False)
         Dim oForm As Form = OnUi(UiThread, Function()
                                                Dim tApp As Type = GetType(BrisaLor.Form1).Assembly.GetType("BrisaLor.My.MyApplication")
