@@ -190,7 +190,7 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
         Dim Item As String
         Dim strPortSplit() As String
 
-        strSplit = strText.Split(ControlChars.Cr)
+        strSplit = strText.Replace(vbCrLf, vbCr).Split(ControlChars.Cr)
 
         If strSplit.Length <= 1 Then
             strSplit = strText.Split(ControlChars.Lf)

@@ -643,8 +643,8 @@ Partial Public Class Form1
                     For Each _kvp In dicAlreadyChecked
                         If _alResulArry.Count > 0 Then
                             ' Each entry goes in at a random position among those already
-                            ' collected, which shuffles the output.
-                            _intAddAt = GetRnd(0, _alResulArry.Count - 1)
+                            ' collected or after them all, which shuffles the output.
+                            _intAddAt = GetRnd(0, _alResulArry.Count)
                         Else
                             _intAddAt = 0
                         End If
@@ -798,15 +798,15 @@ Partial Public Class Form1
         If _eRet = RETVAL.EX_SYSTEM_REQ_BY_USER_UNABLE Then
 
             ' on first run
+            ' From here on the 30-proxy cap applies, and anonymity filtering is forced off on the
+            ' next options save or start. Set before the limit label, which is drawn from it.
+            dSettingsGlobal.eTerminationHandler = TERMDO.Find_Alive_Notingly
+
             Call DoShowLimitInfo(True)
 
             MsgBox(strAttrib_SelPathFile & dSettingsGlobal.eWorkingTime.ToString(strAttrib_ToString02) & _
                 strAttrib_And & dSettingsGlobal.eAfterWorkingTime.ToString(strAttrib_ToString02) & _
                 strApprox_On_Path & 30 & strAttrib_TestFinish03, MsgBoxStyle.Exclamation, strFC)
-
-            ' From here on the 30-proxy cap applies, and anonymity filtering is forced off on the
-            ' next options save or start.
-            dSettingsGlobal.eTerminationHandler = TERMDO.Find_Alive_Notingly
 
             Me.Text = strFC & strAttrib_TestFinish04 & strAppVersion & strAttrib_TitleExpired
 

@@ -1336,7 +1336,7 @@ Partial Class Form1
         'Tpagecon
         '
         Me.Tpagecon.Name = "Tpagecon"
-        Me.Tpagecon.Text = "Connections"
+        Me.Tpagecon.Text = "Conn."
         '
         'tpageconfig
         '
@@ -1346,7 +1346,7 @@ Partial Class Form1
         Me.tpageconfig.Controls.Add(Me.cmdDeleteProxy)
         Me.tpageconfig.Controls.Add(Me.lblProxyListFormat)
         Me.tpageconfig.Name = "tpageconfig"
-        Me.tpageconfig.Text = "Proxy list"
+        Me.tpageconfig.Text = "Proxies"
         Me.txtConfFile.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.txtConfFile.Location = New System.Drawing.Point(548, 3)
         Me.txtConfFile.Name = "txtConfFile"

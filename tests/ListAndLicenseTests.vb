@@ -20,6 +20,9 @@ Public Class ListAndLicenseTests
         OnUi(oForm, Sub() CType(Ctl(oForm, "TabControl2"), TabControl).SelectedTab = CType(Ctl(oForm, "TabPage2"), TabPage))
         OnUi(oForm, Sub() CType(Ctl(oForm, "TabControl1"), TabControl).SelectedTab = CType(Ctl(oForm, "tpageconfig"), TabPage))
         Assert.Equal(3, OnUi(oForm, Function() oGrid.Rows.Count))
+        ' The page's tab lies clear of the check box beside the tabs, so a click reaches it.
+        Dim oTabs As TabControl = CType(Ctl(oForm, "TabControl1"), TabControl)
+        Assert.True(OnUi(oForm, Function() oTabs.Left + oTabs.GetTabRect(oTabs.TabCount - 1).Right < Ctl(oForm, "CheckBox18").Left))
 
         Click(oForm, "cmdDeleteProxy")
         Assert.True(WaitFor(Function() Quick_ConfData.Count = 0 AndAlso OnUi(oForm, Function() oGrid.Rows.Count) = 0, 15000))

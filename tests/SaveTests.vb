@@ -41,6 +41,19 @@ Public Class SaveTests
         Assert.Equal("10.0.0.3:80" & vbTab & "Localnet", sLines(0))
         Assert.DoesNotContain(sLines, Function(l) l.StartsWith("10.0.0.1:") Or l.StartsWith("10.0.0.2:"))
 
+        ' Shuffled, the first checked proxy is not always put last, so the cap does not always drop it.
+        SetChecked(oForm, "rdbProxyLevelTransparent", True)
+        SetChecked(oForm, "rdbSortingRandom", True)
+        Dim bFirstSaved As Boolean = False
+        For iSave As Integer = 1 To 10
+            oForm.BeginInvoke(New Action(Sub() CallMember(oForm, "Do_Store_Proxies_Into_File", Nothing, Nothing)))
+            Answer("OK")
+            bFirstSaved = bFirstSaved Or File.ReadAllLines(sFile).Contains("10.0.0.1:80" & vbTab & "Localnet")
+        Next
+        Assert.True(bFirstSaved)
+        SetChecked(oForm, "rdbSortingRandom", False)
+        SetChecked(oForm, "rdbProxyLevelTransparent", False)
+
         ' The copy takes the same filters, but no cap, and only while proxies are worked on.
         oForm.BeginInvoke(New Action(Sub() CallMember(oForm, "Do_btnProxiesAlive2Clipboard_Click", Nothing, Nothing)))
         Assert.Null(Answer("OK", 2000))

@@ -76,7 +76,7 @@ Public Class SearchTests
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 30000))
         Assert.True(WaitFor(Function() eState = STATE.Stop, 15000))
         OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
-        File.WriteAllLines(sFile, New String() {"127.0.0.2:" & (Port + 1), "127.0.0.4 " & (Port + 3)})
+        File.WriteAllText(sFile, "127.0.0.2:" & (Port + 1) & vbCrLf & "127.0.0.4 " & (Port + 3) & vbCrLf)
         Click(oForm, "btnFinder")
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 60000))
         Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))

@@ -56,17 +56,26 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub TrialRecordIsWrittenThenReadAndRunsOut()
+    Public Sub AnExpiredOrBrokenTrialRecordCapsTheSavedListAtThirty()
         Dim sRecord As String = Path.Combine(Dir, "BrisaLor.idx")
-        Dim oSettings As New clsSettingsGlobal
-        File.Delete(sRecord)
-        Assert.Equal(RETVAL.Ok, oSettings.AUT_Read_Time_And_Since())
-        Assert.True(File.Exists(sRecord))
-        Assert.Equal("17:00", oSettings.eAfterWorkingTime.ToString("HH:mm"))
+        FreshFiles()
         File.WriteAllLines(sRecord, New String() {Date.Today.AddDays(-11).ToString("yyyy-MM-dd"), "07:30", "16:00"})
-        Assert.Equal(RETVAL.EX_SYSTEM_REQ_BY_USER_UNABLE, oSettings.AUT_Read_Time_And_Since())
+        Dim sMessage As String = Nothing
+        Dim thAnswer As New Threading.Thread(Sub() sMessage = Answer("OK"))
+        thAnswer.Start()
+        Dim oForm As Form = StartApp(False)
+        Assert.True(thAnswer.Join(60000))
+        Assert.Equal("The trial time is over. Between 07:30 and 16:00 each saved list holds at most 30 proxies.", sMessage)
+        Assert.Equal("BrisaLor 1.0 - trial expired", OnUi(oForm, Function() oForm.Text))
+        Assert.Equal("Limited: at most 30 proxies per saved list.", OnUi(oForm, Function() Ctl(oForm, "lblLimitInfo").Text))
+        CloseApp(oForm)
+
+        FreshFiles()
         File.WriteAllText(sRecord, "not a record")
-        Assert.Equal(RETVAL.EX_UNKNOWN, oSettings.AUT_Read_Time_And_Since())
+        oForm = StartApp(False)
+        Assert.Equal("BrisaLor 1.0 - invalid trial record", OnUi(oForm, Function() oForm.Text))
+        Assert.Equal("Limited: at most 30 proxies per saved list.", OnUi(oForm, Function() Ctl(oForm, "lblLimitInfo").Text))
+        CloseApp(oForm)
         File.Delete(sRecord)
     End Sub
 End Class
