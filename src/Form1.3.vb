@@ -55,7 +55,8 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                 For Each itemClient As KeyValuePair(Of String, ClientInfo) In ClientList
                     If itemClient.Value.ProxyHideStr = varIn Then
                         If itemClient.Value.CheckStatus = CHECK_STATUS.Processing Then
-                            GoTo TIEP
+                            CheckerRet = String.Empty
+                            Exit For
                         End If
                     End If
                 Next
@@ -69,6 +70,10 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                     DoSetRequest(ClientInfoView, CHECK_STATUS.Processing)
                 End If
             End SyncLock
+            If CheckerRet = String.Empty Then
+                Threading.Thread.Sleep(3000)
+                Continue While
+            End If
 
             If CheckerRet <> String.Empty And Not ClientInfoView Is Nothing Then
                 GetIPProxy(LastLine, CheckerRet, StrProxy, StrTime, CheckerStatus, False)
@@ -104,7 +109,7 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                         .CheckStatus = CHECK_STATUS.Unprocessed
                         .RadifyLevel = 1
                     End With
-                    ClientList.Add(itemClient, addClientInfoView)
+                    If Not ClientList.ContainsKey(itemClient) Then ClientList.Add(itemClient, addClientInfoView)
                 Next
 
                 While CurrentModeUse = ModeUse.PAUSE
@@ -154,7 +159,7 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                         If strTime.IndexOf("/") < 0 Then
                             Exit While
                         End If
-                        strTime = strTime.Replace("/", "://")
+                        strTime = strTime.Replace("/", ":")
                     End While
                 End If
                 CheckerStatus = CheckerRet
@@ -241,13 +246,13 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
 
                                 iIndex = Item.IndexOf(strbuf)
                                 If iIndex >= 0 Then
-                                    strPortSplit = Item.Split(" "c)
+                                    strPortSplit = Item.Split(ControlChars.Cr)
                                     For iLvl = 0 To strPortSplit.Length - 1
                                         If strPortSplit(iLvl) = strbuf Then
                                             Exit For
                                         End If
                                     Next
-                                    For iRIndex = iLvl - 1 To 0 Step -1
+                                    For iRIndex = iLvl + 1 To strPortSplit.Length - 1
                                         If IsNumeric(strPortSplit(iRIndex)) Then
                                             If Convert.ToUInt32(strPortSplit(iRIndex)) >= 80 Then
                                                 strTemp = strPortSplit(iRIndex)

@@ -237,22 +237,21 @@ Partial Public Class Form1
 
             DoReadProxySourcesFile()
 
-            ' These boxes must hold numbers. CInt throws on anything else, and the settings after
-            ' the failing line are then not applied.
-            intSetFast = CInt(m_ofrmOption.txtFast.Text)
-            intSetMedium = CInt(m_ofrmOption.txtMedium.Text)
-            intSetSlow = CInt(m_ofrmOption.txtSlow.Text)
+            ' These boxes must hold numbers; one that holds anything else keeps its earlier value.
+            If IsNumeric(m_ofrmOption.txtFast.Text) Then intSetFast = CInt(m_ofrmOption.txtFast.Text)
+            If IsNumeric(m_ofrmOption.txtMedium.Text) Then intSetMedium = CInt(m_ofrmOption.txtMedium.Text)
+            If IsNumeric(m_ofrmOption.txtSlow.Text) Then intSetSlow = CInt(m_ofrmOption.txtSlow.Text)
 
             m_bSettings_OK = m_ofrmOption.cbCheckAnonimity.Checked
 
-            intSetTimeOutUrl = CInt(m_ofrmOption.txtTimeOutConnect.Text)
-            intSetTimeOutRespons = CInt(m_ofrmOption.txtTimeOutReadWrite.Text)
-            intSetTimeOutSearchUrl = CInt(m_ofrmOption.txtTimeOutSearchUrl.Text)
+            If IsNumeric(m_ofrmOption.txtTimeOutConnect.Text) Then intSetTimeOutUrl = CInt(m_ofrmOption.txtTimeOutConnect.Text)
+            If IsNumeric(m_ofrmOption.txtTimeOutReadWrite.Text) Then intSetTimeOutRespons = CInt(m_ofrmOption.txtTimeOutReadWrite.Text)
+            If IsNumeric(m_ofrmOption.txtTimeOutSearchUrl.Text) Then intSetTimeOutSearchUrl = CInt(m_ofrmOption.txtTimeOutSearchUrl.Text)
 
             If m_ofrmOption.rdbReadUrlOnce.Checked = True Then
                 ' -1 is stored when reading each URL once is selected, instead of a loop count.
                 intSetNrLoopsActualPath = -1
-            Else
+            ElseIf IsNumeric(m_ofrmOption.txtNrLoopsActualPath.Text) Then
                 intSetNrLoopsActualPath = CInt(m_ofrmOption.txtNrLoopsActualPath.Text)
             End If
 
@@ -415,9 +414,9 @@ Partial Public Class Form1
                 ' Skips the proxy text plus one separator character. For example, a 10-character
                 ' proxy found at 100 puts _i at 111.
                 _i = _i + (sActualProxy.Length + 1)
-                ' The country must end with a space. If no space follows, _j is -1 and Substring
-                ' throws.
+                ' The country ends at a space, or at the end of the body if no space follows.
                 Dim _j As Integer = sDecodedBody.ToLower.IndexOf(" ", _i)
+                If _j < 0 Then _j = sDecodedBody.Length
                 sActualCountry = sDecodedBody.Substring(_i, _j - _i).Trim()
 
                 If TEXT_OK_ProxyOkay(sActualCountry) = True Then
@@ -587,6 +586,7 @@ Partial Public Class Form1
         Dim _alResulArry As ArrayList = New ArrayList()
         Dim _kvp As KeyValuePair(Of String, Proxy)
         Dim _oProx As Proxy
+        Dim sw As StreamWriter = Nothing
 
         If Me.txtFileName.Text.Trim().ToLower().EndsWith(strExtension_TXT) = False Then
             MsgBox(LNG.msgMustBeTextfile, MsgBoxStyle.OkOnly, strFC)
@@ -662,7 +662,7 @@ Partial Public Class Form1
 
 
             ' CreateText overwrites an existing file of that name.
-            Dim sw As StreamWriter = File.CreateText(Me.txtFileName.Text)
+            sw = File.CreateText(Me.txtFileName.Text)
 
             For Each _oProx In _alResulArry
 
@@ -742,6 +742,7 @@ Partial Public Class Form1
             Call DoEnableControlsProxySource(True, True, True, True, True)
 
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
             MsgBox(strAttrib_TestFailed01 & Me.txtFileName.Text & strAttrib_TestFinish02, MsgBoxStyle.OkOnly, Nothing)
             Call DoEnableControlsProxySource(True, True, True, True, True)
         End Try
@@ -908,6 +909,7 @@ Partial Public Class Form1
 
             Try
 
+                SyncLock AlreadyCheckedLock
                 For Each _kvp In dicAlreadyChecked
 
                     _oProx = _kvp.Value
@@ -980,6 +982,7 @@ Partial Public Class Form1
 
 
                 Next
+                End SyncLock
 
 
                 ' Nothing is copied and no message is shown when no entry passes the filters.

@@ -71,8 +71,11 @@ Partial Public Class Form1
 
     Private Sub LoadConfFile(ByVal f As String)
 
-        ' The grid is emptied before the existence check, so a missing file leaves it empty.
-        ' Quick_ConfData is not cleared here and keeps earlier entries.
+        ' The grid and Quick_ConfData are emptied before the existence check, so a missing file
+        ' leaves both empty and a second file replaces the first.
+        SyncLock SyncList
+            Quick_ConfData.Clear()
+        End SyncLock
         dtgConfProxies.Rows.Clear()
 
         'Test if files exists

@@ -194,9 +194,9 @@ Public Class frmOptions
     Private Sub cmdWorkerRestoreDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWorkerRestoreDefault.Click
 
         If MsgBox("Do you want to restore default option?", MsgBoxStyle.YesNo, g_sProgramName) = MsgBoxResult.Yes Then
-            Me.cboWorkerConnectionTimeout.Text = 60
+            Me.cboWorkerConnectionTimeout.Text = 30
             Me.cboWorkerConnectionRetry.Text = 1
-            Me.cboWorkerMaxConcurrent.Text = 3
+            Me.cboWorkerMaxConcurrent.Text = 50
         End If
 
     End Sub

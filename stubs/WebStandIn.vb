@@ -89,7 +89,7 @@ Public Class WebStandIn
 
     ''' <summary>
     ''' The source pages: list1 lists the first two proxies and links to its second page, which
-    ''' lists the third; list2 lists the last one. Other names are not found.
+    ''' lists the third, and to list2, which lists the last one. Other names are not found.
     ''' </summary>
     Private Function SourcePage(ByVal sName As String) As String
         Dim sList As String
@@ -97,7 +97,7 @@ Public Class WebStandIn
         Select Case sName
             Case "list1.onion"
                 sList = m_lstProxies(0) & vbLf & m_lstProxies(1)
-                sLink = "<a href=""list1-2.onion"">page 2</a>"
+                sLink = "<a href=""list1-2.onion"">page 2</a> <a href=""list2.onion"">more</a>"
             Case "list1-2.onion"
                 sList = m_lstProxies(2)
             Case "list2.onion"

@@ -14,6 +14,12 @@ Public Class CountryTests
         sActualCountry = String.Empty
         CallMember(oForm, "Do_Proxies_Check_Urls_Http")
         Assert.Equal("Localnet", sActualCountry)
+        ' A first answer that ends right after its country is read to its end, and the next source is asked.
+        strUrlTocCheck = "http://127.0.0.1:" & Port & "/localnet"
+        strAttrib_TestSearch01 = "stand-in:"
+        sActualCountry = String.Empty
+        CallMember(oForm, "Do_Proxies_Check_Urls_Http")
+        Assert.Equal("Localnet", sActualCountry)
         CloseApp(oForm)
     End Sub
 End Class

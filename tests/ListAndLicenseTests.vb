@@ -24,6 +24,11 @@ Public Class ListAndLicenseTests
         Dim oTabs As TabControl = CType(Ctl(oForm, "TabControl1"), TabControl)
         Assert.True(OnUi(oForm, Function() oTabs.Left + oTabs.GetTabRect(oTabs.TabCount - 1).Right < Ctl(oForm, "CheckBox18").Left))
 
+        ' A second file replaces the first in the list as well as in the grid.
+        File.WriteAllText(sFile, "1.2.3.6:8000" & vbCrLf)
+        OnUi(oForm, Sub() CallMember(oForm, "LoadConfFile", sFile))
+        Assert.Equal("1.2.3.6", Quick_ConfData.Values.Single().proxy_ip)
+
         Click(oForm, "cmdDeleteProxy")
         Assert.True(WaitFor(Function() Quick_ConfData.Count = 0 AndAlso OnUi(oForm, Function() oGrid.Rows.Count) = 0, 15000))
         CloseApp(oForm)

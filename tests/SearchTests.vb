@@ -33,6 +33,10 @@ Public Class SearchTests
         Assert.Equal(PROXY_SPEED.Medium, dicAlreadyChecked("127.0.0.3:" & (Port + 2)).eSpeed)
         Assert.Equal(PROXY_SPEED.Slow, dicAlreadyChecked("127.0.0.4:" & (Port + 3)).eSpeed)
         Assert.Equal("Elite", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgvShowNewIP"), DataGridView).Rows(2).Cells(4).Value)))
+        ' A source address ending in .onion/ reads the slashes of its page as port separators.
+        Dim aArgs As Object() = {0, "http://127.0.0.1:" & Port & "/pages/x.onion/", String.Empty, String.Empty, CHECKER_STATUS.HaveIP, False}
+        Assert.Equal(RETURN_STATUS.Success, CallMember(oForm, "GetIPProxy", aArgs))
+        Assert.Contains("stand-in: :pages:x.onion:", CStr(aArgs(3)))
         CloseApp(oForm)
     End Sub
 
@@ -76,10 +80,12 @@ Public Class SearchTests
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 30000))
         Assert.True(WaitFor(Function() eState = STATE.Stop, 15000))
         OnUi(oForm, Sub() Ctl(oForm, "btnFinder").Enabled = True)
-        File.WriteAllText(sFile, "127.0.0.2:" & (Port + 1) & vbCrLf & "127.0.0.4 " & (Port + 3) & vbCrLf)
+        ' The port may also stand later in the line.
+        File.WriteAllText(sFile, "127.0.0.2:" & (Port + 1) & vbCrLf & "127.0.0.3 HTTP " & (Port + 2) & vbCrLf & "127.0.0.4 " & (Port + 3) & vbCrLf)
         Click(oForm, "btnFinder")
         Assert.Equal(strTerminatedAllChecks, Answer("OK", 60000))
         Assert.Equal(ProxyAnonymity.Transparent, TypeOf_("127.0.0.2"))
+        Assert.Equal(ProxyAnonymity.Anonymous, TypeOf_("127.0.0.3"))
         Assert.Equal(ProxyAnonymity.Elite, TypeOf_("127.0.0.4"))
         OnUi(oForm, Sub() oGrid.Rows.Clear())
         Assert.True(WaitFor(Function() OnUi(oForm, Function() Ctl(oForm, "btnFinder").Text) = LNG.btnStart, 15000))

@@ -15,12 +15,21 @@ Public Class SettingsTests
         Assert.Equal("Sorry FREE edition does not support proxy judging.", Answer("OK"))
         ' The handler unticks the box after the message returns.
         Assert.True(WaitFor(Function() Not OnUi(oOptions, Function() CType(Ctl(oOptions, "chkJudgeEnabled"), CheckBox).Checked), 15000))
+        ' Default puts back the worker values the program starts with.
+        OnUi(oOptions, Sub()
+                           Ctl(oOptions, "cboWorkerConnectionTimeout").Text = "100"
+                           Ctl(oOptions, "cboWorkerMaxConcurrent").Text = "500"
+                       End Sub)
+        Click(oOptions, "cmdWorkerRestoreDefault")
+        Assert.Equal("Do you want to restore default option?", Answer("Yes"))
+        Assert.Equal("30 1 50", OnUi(oOptions, Function() Ctl(oOptions, "cboWorkerConnectionTimeout").Text & " " & Ctl(oOptions, "cboWorkerConnectionRetry").Text & " " & Ctl(oOptions, "cboWorkerMaxConcurrent").Text))
         OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
         Click(oOptions, "cmdOkay")
         Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
         OnUi(oOptions, Sub()
                            Ctl(oOptions, "txtProxySourceUrls").Text = "http://127.0.0.1:" & Port & "/sources/list2.onion," & vbCrLf & "127.0.0.1:" & Port & "/sources/list1.onion"
                            Ctl(oOptions, "txtFast").Text = "800"
+                           Ctl(oOptions, "txtMedium").Text = String.Empty
                            Ctl(oOptions, "txtSlow").Text = "4000"
                        End Sub)
         Click(oOptions, "cmdOkay")
@@ -34,6 +43,8 @@ Public Class SettingsTests
         intSetSlow = 5000
         oForm = StartApp(False)
         Assert.Equal(800, intSetFast)
+        ' The emptied box kept its value; the boxes after it were still saved.
+        Assert.Equal(3000, intSetMedium)
         Assert.Equal(4000, intSetSlow)
         Assert.Equal("http://127.0.0.1:" & Port & "/sources/list2.onion," & "http://127.0.0.1:" & Port & "/sources/list1.onion", g_sProxySourceUrls)
         Assert.Equal("http://127.0.0.1:" & Port & "/sources/list1.onion", OnUi(oForm, Function() CStr(CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows(1).Cells(0).Value)))
