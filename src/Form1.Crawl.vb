@@ -83,8 +83,7 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                 If CheckerStatus = CHECKER_STATUS.HaveIP Then
                     FindIPAddressPath(ClientInfoView, StrTime)
                     If ClientInfoView.RadifyLevel = 0 Then
-                        ClientInfoView.ExecuteRadifyDeatil(StrProxy, "", ArrayExInfo)
-                        ClientInfoView.ExecuteRadifyDeatil(StrProxy, "", ArrayExInfo)
+                        ClientInfoView.ExecuteRadifyDetail(StrProxy, "", ArrayExInfo)
                     End If
                 End If
             End If

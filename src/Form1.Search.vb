@@ -755,7 +755,7 @@ Partial Public Class Form1
 
 #Region "Open merged file"
 
-    Private Sub Do_Btn_Selet_Output_File_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Do_Btn_Select_Output_File_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Me.dlgSaveProxyFile.Filter = strMitarbeiter.dlgFilterTextDateien
         ' Cleared first, so an empty name after the dialog means it was cancelled.
@@ -1007,7 +1007,7 @@ Partial Public Class Form1
 
 #Region "onlyTransparentAnonymesElites"
 
-    Private Sub Do_txtOnlyElite_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Do_txtOnlyTransparent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         bProxyLevelTransparent = Me.rdbProxyLevelTransparent.Checked
     End Sub
 
@@ -1015,7 +1015,7 @@ Partial Public Class Form1
         bProxyLevelAnonymous = Me.rdbProxyLevelAnonymous.Checked
     End Sub
 
-    Private Sub Do_txtOnlyTransparent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Do_txtOnlyElite_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         bProxyLevelElite = Me.rdbProxyLevelElite.Checked
     End Sub
 

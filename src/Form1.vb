@@ -112,13 +112,13 @@ Partial Public Class Form1
         AddHandler btnFinder.Click, AddressOf DoBtnFinderClick
         AddHandler btnOption.Click, AddressOf DoBtnOptionClick
         AddHandler btnClear.Click, AddressOf StopCheckProxy
-        AddHandler btnSelectOutputFile.Click, AddressOf Do_Btn_Selet_Output_File_Clic
+        AddHandler btnSelectOutputFile.Click, AddressOf Do_Btn_Select_Output_File_Click
         AddHandler btnLoadProxiesFromFile.Click, AddressOf Do_btnLoadProxiesFromFile_Click
         AddHandler btnProxiesAlive2Clipboard.Click, AddressOf Do_btnProxiesAlive2Clipboard_Click
         AddHandler btnProxies3NewerSelectedFile.Click, AddressOf Do_btnProxies3NewerSelectedFile_Click
-        AddHandler rdbProxyLevelTransparent.CheckedChanged, AddressOf Do_txtOnlyElite_CheckedChanged
+        AddHandler rdbProxyLevelTransparent.CheckedChanged, AddressOf Do_txtOnlyTransparent_CheckedChanged
         AddHandler rdbProxyLevelAnonymous.CheckedChanged, AddressOf Do_txtOnlyAnonymous_CheckedChanged
-        AddHandler rdbProxyLevelElite.CheckedChanged, AddressOf Do_txtOnlyTransparent_CheckedChanged
+        AddHandler rdbProxyLevelElite.CheckedChanged, AddressOf Do_txtOnlyElite_CheckedChanged
         AddHandler rdbProxySpeedSlow.CheckedChanged, AddressOf Do_rbOnlySpeedSlow_CheckedChanged
         AddHandler rdbProxySpeedMedium.CheckedChanged, AddressOf Do_rbOnlySpeedMedium_CheckedChanged
         AddHandler rdbProxySpeedFast.CheckedChanged, AddressOf Do_rbOnlySpeedFast_CheckedChanged

@@ -40,7 +40,7 @@ Public Class ClientInfo
     ''' Adds to lstPages every page that the body links to and whose address holds sFilter,
     ''' resolved against this page's address; pages already listed are not added again.
     ''' </summary>
-    Public Sub ExecuteRadifyDeatil(ByVal sBody As String, ByVal sFilter As String, ByVal lstPages As ArrayList)
+    Public Sub ExecuteRadifyDetail(ByVal sBody As String, ByVal sFilter As String, ByVal lstPages As ArrayList)
         Dim sLink As String
         For Each mLink As Match In Regex.Matches(sBody, "href\s*=\s*[""']([^""'#]+)[""']", RegexOptions.IgnoreCase)
             Try
