@@ -9,16 +9,9 @@ Imports System.Web
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private procInterfaceStuff As Thread()
-    Private procStartNewInstance As Thread()
-    Private manualStartNewInstance As AutoResetEvent()
-    Private manualInterfaceStuff As AutoResetEvent
     Private lastStartupReportText As String()
     Private lastStartupReportTextLower As String()
-    Private lastServerStringAppendMessage As String
-    Private lastServerStringAppendMessageLower As String
     Private lastServerDWN As ResponseCode()
-    Private lastInterfaceDWN As ResponseCode
     Private processedStructureForInterface As mySocketStructure
 
     ''' <summary>
@@ -78,10 +71,10 @@ Partial Public Class Form1
                     End Select
                 End If
                 ' Code 1001 is the interface reply. Any other code is used as an index into the
-                ' per-client arrays, so it must lie between 0 and threadsToTerminateToClose - 1. A
+                ' per-client arrays, so it must lie between 0 and iNumberOfRadifier - 1. A
                 ' bad index, or arrays not yet created, throws inside the Try and the record is
                 ' dropped.
-                If lCode = 1001 Then
+                If lCode = iCallbackId Then
                     If cntrStep > 0 Then
                         Try
                             ' A non-numeric code prefix throws here, so the event is never set and
@@ -118,7 +111,7 @@ Partial Public Class Form1
                                 lastStartupReportText(lCode) = lastStartupReportText(lCode).Substring(0, idxEnter)
                             End If
                             ' The slot's event wakes only the client thread with that index.
-                            manualStartNewInstance(lCode).Set()
+                            ThreadEvents(lCode).Set()
                         End If
                     Catch ex As Exception
                     End Try
@@ -273,8 +266,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub StartSingleGUI()
-        procStartNewInstance = New Thread(0 To threadsToTerminateStart - 1) {}
-        ThreadChecker = procStartNewInstance
+        ThreadChecker = New Thread(0 To iNumberOfChecker - 1) {}
 
         If bExpertMode Then
             ' With bStopThreads already True, each checker thread exits as soon as no proxy is
@@ -282,14 +274,14 @@ Partial Public Class Form1
             bStopThreads = True
 
             Dim intCurrentThread As Integer = 0
-            For intCurrentThread = 0 To threadsToTerminateStart - 1
-                procStartNewInstance(intCurrentThread) = New Thread(AddressOf StartGUINowSub)
-                procStartNewInstance(intCurrentThread).IsBackground = True
-                procStartNewInstance(intCurrentThread).Start(intCurrentThread)
+            For intCurrentThread = 0 To iNumberOfChecker - 1
+                ThreadChecker(intCurrentThread) = New Thread(AddressOf StartGUINowSub)
+                ThreadChecker(intCurrentThread).IsBackground = True
+                ThreadChecker(intCurrentThread).Start(intCurrentThread)
             Next intCurrentThread
 
-            For intCurrentThread = 0 To threadsToTerminateStart - 1
-                procStartNewInstance(intCurrentThread).Join()
+            For intCurrentThread = 0 To iNumberOfChecker - 1
+                ThreadChecker(intCurrentThread).Join()
             Next intCurrentThread
         End If
 
@@ -306,33 +298,31 @@ Partial Public Class Form1
     ''' into them by slot index. Each client thread gets its slot number as its argument.
     ''' </summary>
     Private Sub RunSingleGUI()
-        procInterfaceStuff = New Thread(0 To threadsToTerminateToClose - 1) {}
-        ThreadRadify = procInterfaceStuff
-        manualStartNewInstance = New AutoResetEvent(0 To threadsToTerminateToClose - 1) {}
-        lastStartupReportText = New String(0 To threadsToTerminateToClose - 1) {}
-        lastStartupReportTextLower = New String(0 To threadsToTerminateToClose - 1) {}
-        lastServerDWN = New ResponseCode(0 To threadsToTerminateToClose - 1) {}
+        ThreadRadify = New Thread(0 To iNumberOfRadifier - 1) {}
+        ThreadEvents = New AutoResetEvent(0 To iNumberOfRadifier - 1) {}
+        lastStartupReportText = New String(0 To iNumberOfRadifier - 1) {}
+        lastStartupReportTextLower = New String(0 To iNumberOfRadifier - 1) {}
+        lastServerDWN = New ResponseCode(0 To iNumberOfRadifier - 1) {}
 
-        procStartNewInstance = New Thread(0 To threadsToTerminateStart - 1) {}
-        ThreadChecker = procStartNewInstance
+        ThreadChecker = New Thread(0 To iNumberOfChecker - 1) {}
 
         Dim intCurrentThread As Integer = 0
-        For intCurrentThread = 0 To threadsToTerminateToClose - 1
-            manualStartNewInstance(intCurrentThread) = New AutoResetEvent(False)
+        For intCurrentThread = 0 To iNumberOfRadifier - 1
+            ThreadEvents(intCurrentThread) = New AutoResetEvent(False)
             lastStartupReportText(intCurrentThread) = String.Empty
             lastStartupReportTextLower(intCurrentThread) = String.Empty
             lastServerDWN(intCurrentThread) = ResponseCode.None
 
-            procInterfaceStuff(intCurrentThread) = New Thread(AddressOf StartOneWorkingClient)
-            procInterfaceStuff(intCurrentThread).IsBackground = True
-            procInterfaceStuff(intCurrentThread).Start(CInt(intCurrentThread))
+            ThreadRadify(intCurrentThread) = New Thread(AddressOf StartOneWorkingClient)
+            ThreadRadify(intCurrentThread).IsBackground = True
+            ThreadRadify(intCurrentThread).Start(intCurrentThread)
         Next intCurrentThread
 
         If bExpertMode Then
-            For intCurrentThread = 0 To threadsToTerminateStart - 1
-                procStartNewInstance(intCurrentThread) = New Thread(AddressOf StartGUINowSub)
-                procStartNewInstance(intCurrentThread).IsBackground = True
-                procStartNewInstance(intCurrentThread).Start(intCurrentThread)
+            For intCurrentThread = 0 To iNumberOfChecker - 1
+                ThreadChecker(intCurrentThread) = New Thread(AddressOf StartGUINowSub)
+                ThreadChecker(intCurrentThread).IsBackground = True
+                ThreadChecker(intCurrentThread).Start(intCurrentThread)
             Next intCurrentThread
         End If
 
@@ -340,14 +330,14 @@ Partial Public Class Form1
         ' leave once no proxy is waiting.
         bStopThreads = False
 
-        For intCurrentThread = 0 To threadsToTerminateToClose - 1
-            procInterfaceStuff(intCurrentThread).Join()
+        For intCurrentThread = 0 To iNumberOfRadifier - 1
+            ThreadRadify(intCurrentThread).Join()
         Next intCurrentThread
         bStopThreads = True
 
         If bExpertMode Then
-            For intCurrentThread = 0 To threadsToTerminateStart - 1
-                procStartNewInstance(intCurrentThread).Join()
+            For intCurrentThread = 0 To iNumberOfChecker - 1
+                ThreadChecker(intCurrentThread).Join()
             Next intCurrentThread
         End If
 
@@ -515,7 +505,7 @@ Partial Public Class Form1
         For Each oThread As Thread In New Thread() {m_thProxy, m_thProxyHttp, m_thProx2txt}
             If oThread IsNot Nothing AndAlso oThread.IsAlive Then oThread.Abort()
         Next
-        For Each oThreads As Thread() In New Thread()() {procInterfaceStuff, procStartNewInstance}
+        For Each oThreads As Thread() In New Thread()() {ThreadRadify, ThreadChecker}
             If oThreads Is Nothing Then Continue For
             For Each oThread As Thread In oThreads
                 If oThread IsNot Nothing AndAlso oThread.IsAlive Then oThread.Abort()
@@ -583,7 +573,7 @@ Partial Public Class Form1
             StartNewClient()
         Catch ex As Exception
         End Try
-        If manualStartNewInstance(intSlot).WaitOne(intSetTimeOutUrl) AndAlso lastServerDWN(intSlot) = ResponseCode.OK Then
+        If ThreadEvents(intSlot).WaitOne(intSetTimeOutUrl) AndAlso lastServerDWN(intSlot) = ResponseCode.OK Then
             DoStatusText(lastStartupReportText(intSlot))
         End If
         ThreadManager_Proc(intSlot)

@@ -9,9 +9,6 @@ Partial Public Class Form1
     Private ThreadRadify() As System.Threading.Thread
     Private ThreadChecker() As System.Threading.Thread
     Private ThreadEvents() As System.Threading.AutoResetEvent
-    Private CheckerProxy() As String
-    Private CheckerLineInfo() As String
-    Private CheckerResult() As CHECKER_STATUS
 
     Private Sub ThreadManager_Proc(ByVal e As Object)
         Dim LastLine As Integer = e
@@ -164,7 +161,7 @@ TIEP:           'Lấy client đầu tiên trong danh sách có trạng thái ch
                 CheckerStatus = CheckerRet
             Else
                 i = Shell(Application.StartupPath & "" & CheckerID & "" & LastLine & "" & strProxy & "" & StrSection & "" & IIf(ExtraOption, "", "") & "" & StrHWND, AppWinStyle.MinimizedNoFocus, False, -1)
-                manualStartNewInstance(LastLine).WaitOne(70000)
+                ThreadEvents(LastLine).WaitOne(70000)
                 strip = lastStartupReportText(LastLine)
                 strTime = lastStartupReportTextLower(LastLine)
                 CheckerStatus = lastServerDWN(LastLine)

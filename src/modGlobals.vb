@@ -43,10 +43,8 @@ Public Module modGlobals
     Public Const strAttrib_CmdCookies As String = " /cookies:"
     Public Const strCodeSeparator As String = "|"
     Public Const strDoubleEnter As String = vbCrLf & vbCrLf
-    Public Const threadsToTerminateStart As Integer = 2
-    Public Const threadsToTerminateToClose As Integer = 1
-    Public Const iNumberOfChecker As Integer = threadsToTerminateStart
-    Public Const iNumberOfRadifier As Integer = threadsToTerminateToClose
+    Public Const iNumberOfChecker As Integer = 2
+    Public Const iNumberOfRadifier As Integer = 1
     Public b_AutoDeleteProxy As Boolean = True
 #End Region
 

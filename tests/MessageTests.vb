@@ -27,7 +27,7 @@ Public Class MessageTests
         Assert.Equal("Helperland", sActualCountry)
 
         ' A record for slot 0 wakes the client waiting in slot 0.
-        SetMember(oForm, "manualStartNewInstance", New AutoResetEvent() {New AutoResetEvent(False)})
+        SetMember(oForm, "ThreadEvents", New AutoResetEvent() {New AutoResetEvent(False)})
         SetMember(oForm, "lastStartupReportText", New String() {String.Empty})
         SetMember(oForm, "lastStartupReportTextLower", New String() {String.Empty})
         SetMember(oForm, "lastServerDWN", New ResponseCode() {ResponseCode.None})
