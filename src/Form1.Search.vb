@@ -419,7 +419,7 @@ Partial Public Class Form1
                 If _j < 0 Then _j = sDecodedBody.Length
                 sActualCountry = sDecodedBody.Substring(_i, _j - _i).Trim()
 
-                If TEXT_OK_ProxyOkay(sActualCountry) = True Then
+                If IsCountryText(sActualCountry) = True Then
                     Return RETVAL.Ok
                 End If
 
@@ -491,7 +491,7 @@ Partial Public Class Form1
 
                     sActualCountry = _sLine.Substring(_n, _sLine.Length - _n).Trim()
 
-                    If TEXT_OK_ProxyOkay(sActualCountry) = True Then
+                    If IsCountryText(sActualCountry) = True Then
                         Return RETVAL.Ok
                     End If
 
@@ -558,7 +558,7 @@ Partial Public Class Form1
             End If
         End If
 
-        ' The attempts above can write sActualCountry even when TEXT_OK_ProxyOkay rejects it, so a
+        ' The attempts above can write sActualCountry even when IsCountryText rejects it, so a
         ' value here does not prove any attempt returned Ok. When it stays empty, the controls
         ' keep their earlier state.
         If sActualCountry <> String.Empty Then

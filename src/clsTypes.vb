@@ -71,7 +71,7 @@ Public Class NewProxy
 End Class
 
 ''' <summary>
-''' A checked, alive proxy as the save and copy jobs read it.
+''' A checked, alive proxy as saving and copying read it.
 ''' </summary>
 Public Class Proxy
     Public sProxy As String = String.Empty

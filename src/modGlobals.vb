@@ -299,7 +299,7 @@ Public Module modGlobals
     ''' <summary>
     ''' A country answer is usable when it is one to 40 letters, spaces or dashes.
     ''' </summary>
-    Public Function TEXT_OK_ProxyOkay(ByVal sText As String) As Boolean
+    Public Function IsCountryText(ByVal sText As String) As Boolean
         Return System.Text.RegularExpressions.Regex.IsMatch(sText.Trim(), "^[\p{L}][\p{L} \-]{0,39}$")
     End Function
 
