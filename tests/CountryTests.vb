@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class CountryTests
+    Inherits UiTest
     <Fact>
     Public Sub CountryComesFromTheServiceAndTheProgramIsReady()
         sActualCountry = String.Empty

@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class ListAndLicenseTests
+    Inherits UiTest
     <Fact>
     Public Sub ProxyListFileIsLoadedResyncedAndDeleted()
         Dim oForm As Form = StartApp()
@@ -56,7 +57,7 @@ Public Class ListAndLicenseTests
             Click(oLicense, "cmdInstallKey")
             Assert.Equal("BT_INVALID_LICENSE_KEY", Answer("OK"))
             Assert.True(sw.ElapsedMilliseconds >= 2000 * iTry)
-            Assert.True(WaitFor(Function() OpenForm("frmLicense") Is Nothing, 15000))
+            Assert.True(WaitFor(Function() DialogClosed(oLicense), 15000))
         Next
         Assert.Equal(LicenseStatus.TrialLimited, myLicense.Status)
         Assert.Equal(eUserAccountType.Free, g_clsUserAccount.AccountType)

@@ -3,6 +3,7 @@ Imports System.Threading
 Imports BrisaLor
 
 Public Class MessageTests
+    Inherits UiTest
     ''' <summary>
     ''' Sends a helper's WM_COPYDATA record (code, text) to the form's window procedure.
     ''' </summary>

@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class SaveTests
+    Inherits UiTest
     Private Shared Sub Keep(ByVal sProxy As String, ByVal eType As PROXY_TYPE, ByVal eSpeed As PROXY_SPEED)
         dicAlreadyChecked(sProxy) = New Proxy With {.sProxy = sProxy, .sCountry = "Localnet", .eType = eType, .eSpeed = eSpeed}
     End Sub

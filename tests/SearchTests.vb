@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class SearchTests
+    Inherits UiTest
     Private Shared Function TypeOf_(ByVal sIP As String) As ProxyAnonymity
         SyncLock lockListProxy
             Return lstProxy.Values.First(Function(p) p.strIP = sIP).typAnonymity

@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class SettingsTests
+    Inherits UiTest
     <Fact>
     Public Sub OptionsAreCheckedSavedAndShownAgainAfterARestart()
         Dim oForm As Form = StartReady()
@@ -22,7 +23,10 @@ Public Class SettingsTests
                        End Sub)
         Click(oOptions, "cmdWorkerRestoreDefault")
         Assert.Equal("Do you want to restore default option?", Answer("Yes"))
-        Assert.Equal("30 1 50", OnUi(oOptions, Function() Ctl(oOptions, "cboWorkerConnectionTimeout").Text & " " & Ctl(oOptions, "cboWorkerConnectionRetry").Text & " " & Ctl(oOptions, "cboWorkerMaxConcurrent").Text))
+        ' The handler sets the boxes after the question returns.
+        Dim fWorker As Func(Of String) = Function() OnUi(oOptions, Function() Ctl(oOptions, "cboWorkerConnectionTimeout").Text & " " & Ctl(oOptions, "cboWorkerConnectionRetry").Text & " " & Ctl(oOptions, "cboWorkerMaxConcurrent").Text)
+        WaitFor(Function() fWorker() = "30 1 50", 15000)
+        Assert.Equal("30 1 50", fWorker())
         OnUi(oOptions, Sub() Ctl(oOptions, "txtProxySourceUrls").Text = "# none" & vbCrLf & "http://")
         Click(oOptions, "cmdOkay")
         Assert.StartsWith("Invalid ProxySourceUrl option", Answer("OK"))
@@ -33,7 +37,7 @@ Public Class SettingsTests
                            Ctl(oOptions, "txtSlow").Text = "4000"
                        End Sub)
         Click(oOptions, "cmdOkay")
-        Assert.True(WaitFor(Function() OpenForm("frmOptions") Is Nothing, 30000))
+        Assert.True(WaitFor(Function() DialogClosed(oOptions), 30000))
         Assert.Equal(2, OnUi(oForm, Function() CType(Ctl(oForm, "dgInternetSources"), DataGridView).Rows.Count))
         CloseApp(oForm)
 

@@ -1,6 +1,7 @@
 Imports BrisaLor
 
 Public Class StartTests
+    Inherits UiTest
     <Fact>
     Public Sub MainWindowOpensAndStaysShownWithItsPagesSourcesAndALimitedTitle()
         Dim oForm As Form = StartApp()

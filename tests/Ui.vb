@@ -159,14 +159,48 @@ Public Module Ui
         Return f()
     End Function
 
-    Public Function OpenForm(ByVal sTypeName As String) As Form
-        Dim aForms As Form() = New Form() {}
-        Try
-            aForms = Application.OpenForms.Cast(Of Form)().ToArray()
-        Catch ex As InvalidOperationException
-        End Try
-        Return aForms.FirstOrDefault(Function(f) f.GetType().Name = sTypeName AndAlso f.Visible)
+    ''' <summary>
+    ''' The shown forms, oldest first; read again when a form comes or goes while the list is read.
+    ''' </summary>
+    Private Function ShownForms() As Form()
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
     End Function
+
+    Public Function OpenForm(ByVal sTypeName As String) As Form
+        Return ShownForms().FirstOrDefault(Function(f) f.GetType().Name = sTypeName)
+    End Function
+
+    ''' <summary>
+    ''' A dialog is closed once it is hidden and its ShowDialog has returned: until then a click on
+    ''' the main window is handled inside the dialog's modal loop.
+    ''' </summary>
+    Public Function DialogClosed(ByVal oDialog As Form) As Boolean
+        Return Not oDialog.Visible AndAlso Not oDialog.Modal
+    End Function
+
+    ''' <summary>
+    ''' Closes what a failed test left shown, newest first (message boxes, dialogs, then the main
+    ''' window with a Yes to its question), so that the next test can start.
+    ''' </summary>
+    Public Sub CloseShownForms()
+        Dim aShown As Form() = ShownForms()
+        While aShown.Length > 0
+            Dim oNewest As Form = aShown.Last()
+            If TypeOf oNewest Is BrisaLor.Form1 Then
+                CloseApp(oNewest)
+            Else
+                oNewest.BeginInvoke(New Action(AddressOf oNewest.Close))
+                WaitFor(Function() Not oNewest.Visible, 10000)
+            End If
+            aShown = ShownForms()
+            If aShown.LastOrDefault() Is oNewest Then Throw New InvalidOperationException(oNewest.Text & " does not close")
+        End While
+    End Sub
 
     ''' <summary>
     ''' Waits for a message box, presses the button with the given text and returns the box's text
@@ -188,3 +222,14 @@ Public Module Ui
         Return sText
     End Function
 End Module
+
+''' <summary>
+''' Each test class inherits this: xUnit disposes the class after each test, passed or failed.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseShownForms()
+    End Sub
+End Class
