@@ -18,13 +18,14 @@ Public Class clsHttpClient
                        ByVal bKeepAlive As Boolean, ByVal sPostData As String, ByVal sProxy As String,
                        ByVal iConnectTimeout As Integer, ByVal iReadTimeout As Integer, ByRef iResponseTime As Integer)
         Dim oWatch As Stopwatch = Stopwatch.StartNew()
+        Dim oReq As HttpWebRequest = Nothing
         Dim oResp As HttpWebResponse = Nothing
         sResponse = String.Empty
         sHeaders = String.Empty
         iRespCode = 0
         iResponseTime = -1
         Try
-            Dim oReq As HttpWebRequest = CType(WebRequest.Create(sUrl), HttpWebRequest)
+            oReq = CType(WebRequest.Create(sUrl), HttpWebRequest)
             oReq.Timeout = iConnectTimeout
             oReq.ReadWriteTimeout = iReadTimeout
             oReq.AllowAutoRedirect = bAllowRedirect
@@ -69,7 +70,12 @@ Public Class clsHttpClient
             iRespCode = 0
             sResponse = String.Empty
         Finally
-            If oResp IsNot Nothing Then oResp.Close()
+            ' A request that ends without a response (a timeout, or its thread aborted) gives its connection back.
+            If oResp IsNot Nothing Then
+                oResp.Close()
+            ElseIf oReq IsNot Nothing Then
+                oReq.Abort()
+            End If
         End Try
     End Sub
 

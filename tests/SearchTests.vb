@@ -64,6 +64,24 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub ARequestAbortedWhileItWaitsGivesItsProxyConnectionBack()
+        Dim sJudge As String = "http://127.0.0.1:" & Port & "/judge"
+        Dim sProxy As String = Stubs.Proxies(2).Address & ":" & Stubs.Proxies(2).Port
+        Dim sResp As String = String.Empty, sHeaders As String = String.Empty, iCode As Integer, iTime As Integer
+        ' The elite stand-in answers 3.5 s late; Clear aborts the checker thread while it waits.
+        For i As Integer = 1 To 2
+            Dim th As New Threading.Thread(Sub() Call New clsHttpClient().GetPage(sJudge, sResp, iCode, False, sHeaders, Text.Encoding.UTF8, True, -1, False, String.Empty, sProxy, 5000, 5000, iTime))
+            th.Start()
+            Threading.Thread.Sleep(1000)
+            th.Abort()
+            th.Join()
+        Next
+        Call New clsHttpClient().GetPage(sJudge, sResp, iCode, False, sHeaders, Text.Encoding.UTF8, True, -1, False, String.Empty, sProxy, 5000, 5000, iTime)
+        Assert.Equal(200, iCode)
+        Assert.Equal(7, sResp.Split("|"c).Length)
+    End Sub
+
+    <Fact>
     Public Sub LocalSearchChecksTheLocalFilesAndRefusesWithoutThem()
         Dim oForm As Form = StartReady()
         Dim oGrid As DataGridView = CType(Ctl(oForm, "dgLocalSources"), DataGridView)
