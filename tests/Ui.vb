@@ -97,13 +97,9 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Closes the form, answering Yes to the question. The start-up's country lookup may finish
-    ''' first: closing aborts it, and a request aborted midway keeps its connection for the rest of
-    ''' the tests' one process, so that after two no request reaches the stand-in.
+    ''' Closes the form, answering Yes to the question.
     ''' </summary>
     Public Sub CloseApp(ByVal oForm As Form)
-        Dim thLookup As Thread = CType(Member(oForm, "m_thProxyHttp"), Thread)
-        If thLookup IsNot Nothing Then thLookup.Join(60000)
         oForm.BeginInvoke(New Action(AddressOf oForm.Close))
         Answer("Yes")
         WaitFor(Function() Not oForm.Visible OrElse oForm.IsDisposed, 10000)
